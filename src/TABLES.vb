@@ -1,0 +1,3 @@
+Public Class TABLES
+
+End Class

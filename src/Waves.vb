@@ -1,0 +1,3 @@
+Public Class Waves
+
+End Class
