@@ -37,6 +37,9 @@ Partial Public Class CARGO
             ' loop above runs zero times.
             dtgv2.Columns(i).Width = Int(68.94117647058823)
         Next
+        ' Row 0 holds the interpolated hydrostatics that find_hydrost writes and the
+        ' computations read back; a value set in the new-row placeholder would be lost.
+        dtgv2.Rows.Add()
 
         ' The Y axis starts at -0.5 rather than 0, so points slightly below zero stay inside the
         ' plot. The maximums stay automatic.

@@ -83,6 +83,11 @@ Partial Public Class CARGO
         guardar_carga()
     End Sub
 
+    Private Sub SaveToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
+        extensionlbl.Text = ".csv"
+        guardar_carga()
+    End Sub
+
     Private Sub FilesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FilesToolStripMenuItem.Click
 
     End Sub

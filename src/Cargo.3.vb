@@ -76,6 +76,9 @@ Partial Public Class CARGO
 
         Calstxt.Text = "STRESS"
 
+        ' Save writes these up to UBound(BlockCG); without the twist pass they stay zero.
+        ReDim tors(UBound(BlockCG)), torsT(UBound(BlockCG)), PressForce(UBound(BlockCG))
+
         Calculolbl.Text = "0"
 
 

@@ -361,12 +361,11 @@ Partial Public Class CARGO
             err = desplaz * error_rel / 100
         ElseIf FreeShipStress1files.Options.CheckBox3.Checked = True Then
             err = Val(FreeShipStress1files.Options.Abstxt.Text)
-            If torsioncont <> 2 Then
-                MsgBox("No ERROR configuration" & vbCrLf & " Set to relative 5%")
-                err = desplaz * 5 / 100
-                FreeShipStress1files.Options.CheckBox2.Checked = True
-                FreeShipStress1files.Options.Reltxt.Text = "5"
-            End If
+        ElseIf torsioncont <> 2 Then
+            MsgBox("No ERROR configuration" & vbCrLf & " Set to relative 5%")
+            err = desplaz * 5 / 100
+            FreeShipStress1files.Options.CheckBox2.Checked = True
+            FreeShipStress1files.Options.Reltxt.Text = "5"
         End If
 
         cont = 0

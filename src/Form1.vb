@@ -510,7 +510,7 @@ Public Class Form1
 
         Dim factor As Double
         Dim SUMageno As Double
-        For i = 0 To UBound(pesoblock, 1) - 1
+        For i = 0 To UBound(pesoblock, 1)
             For j = 0 To UBound(pesoblock, 2)
                 SUMageno = SUMageno + pesoblock(i, j)
             Next
