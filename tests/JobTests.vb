@@ -181,4 +181,28 @@ Public Class JobTests
                    End Sub)
         Next
     End Sub
+
+    <Fact>
+    Public Sub ShipsParticularsHandsDesignTxtToNotepad()
+        ' notepad.exe is here a link to touch, which creates the file it is handed. Mono drops the
+        ' backslash of "folder\Design.txt" when it splits the arguments.
+        Dim bin = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Process.Start("ln", "-s /usr/bin/touch " & IO.Path.Combine(bin, "notepad.exe")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim folder = Ui.LoadShip()
+        Ui.Run(Sub() CARGO.Button3.PerformClick())
+        Dim handed = folder & "Design.txt"
+        For wait = 1 To 50
+            If IO.File.Exists(handed) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(IO.File.Exists(handed))
+    End Sub
+
+    <Fact>
+    Public Sub HelpAndAboutPdfsSitBesideTheProgram()
+        Dim folder = IO.Path.GetDirectoryName(Application.ExecutablePath)
+        Assert.True(IO.File.Exists(IO.Path.Combine(folder, "readme.pdf")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(folder, "About.pdf")))
+    End Sub
 End Class
