@@ -63,7 +63,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property Name As String
         Friend Owner As Chart
 
-        Protected Sub Changed()
+        Friend Sub Changed()
             If Owner IsNot Nothing Then Owner.Invalidate()
         End Sub
     End Class
@@ -128,10 +128,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public ReadOnly Property AxisX As New Axis(Me)
         Public ReadOnly Property AxisY As New Axis(Me)
-
-        Friend Sub AxisChanged()
-            Changed()
-        End Sub
     End Class
 
     Public Class Axis
@@ -152,7 +148,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As Double)
                 min = value
-                Area.AxisChanged()
+                Area.Changed()
             End Set
         End Property
 
@@ -162,7 +158,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             End Get
             Set(value As Double)
                 max = value
-                Area.AxisChanged()
+                Area.Changed()
             End Set
         End Property
 
@@ -195,10 +191,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property ChartType As SeriesChartType
         Public Property Color As Color
         Public Property BorderWidth As Integer = 1
-
-        Friend Sub PointsChanged()
-            Changed()
-        End Sub
     End Class
 
     Public Class DataPointCollection
@@ -211,12 +203,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public Sub AddXY(x As Double, y As Double)
             List.Add(x, y)
-            Owner.PointsChanged()
+            Owner.Changed()
         End Sub
 
         Public Sub Clear()
             List.Clear()
-            Owner.PointsChanged()
+            Owner.Changed()
         End Sub
     End Class
 
