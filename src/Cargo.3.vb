@@ -620,20 +620,20 @@ Partial Public Class CARGO
 
         LBW = 0
         Despw = 0
-        For E = 1 To a - 1
+        For E = 0 To a - 1
             Differ = cuads(E + 1) - cuads(E)                   'Separation between cuadernas
             AreaM = areas(E + 1)           'Area de la cuaderna E+1
             AreaM1 = areas(E)              'Area de la cuaderna anterior
             ' The trapezoid rule is applied per interval between stations E and E+1, times
-            ' density and the correction factor.
+            ' density and the correction factor; the interval is block E+1, as in Form1.
             ValueTot = 0.5 * Differ * (AreaM + AreaM1) * densw * FcorreccionDesp  'Incremental Volumen
             dif = dif + ValueTot                       'Actualiza el incremental acumulado
-            Mom = BlockCG(E) * ValueTot               'Moment absoluto a actualizar
+            Mom = BlockCG(E + 1) * ValueTot           'Moment absoluto a actualizar
             Mom1 = Mom1 + Mom                          'Acumula el moment
-            vols(E) = ValueTot
+            vols(E + 1) = ValueTot
         Next
         Value = dif + 0.5 * densw * (areas(0) + areas(a))           'Acumula la primera y ultima cuaderna
-        Area0 = Mom1 + BlockCG(0) * vols(0) + BlockCG(a) * vols(a)     'Acumula los segmentos extremos
+        Area0 = Mom1 + BlockCG(0) * vols(0) + BlockCG(a + 1) * vols(a + 1)     'Acumula los segmentos extremos
         If flag0 = 0 Then
             ' Example: raw buoyancy 9800 against desplaz 10000 sets the factor to about
             ' 1.0204, and later wave passes are scaled the same way.

@@ -13,8 +13,8 @@ Public Class JobTests
         Return folder
     End Function
 
-    ''' <summary>COMPUTE STRESS on a wave 100 m long and 4 m high, with a 5 % relative tolerance.</summary>
-    Friend Shared Function Stressed(method As String, twist As Boolean, Optional dynamics As Boolean = False) As List(Of String)
+    ''' <summary>COMPUTE STRESS on a wave 100 m long and 4 m high (or as given), with a 5 % relative tolerance.</summary>
+    Friend Shared Function Stressed(method As String, twist As Boolean, Optional dynamics As Boolean = False, Optional height As String = "4") As List(Of String)
         Return Ui.Run(Sub()
                           If method = "iteration" Then Options.Iterationrb.Checked = True
                           Options.Bendchk.Checked = twist
@@ -22,7 +22,7 @@ Public Class JobTests
                           Options.CheckBox2.Checked = True
                           Options.Reltxt.Text = "5"
                           CARGO.Wlengthtxt.Text = "100"
-                          CARGO.Wheighttxt.Text = "4"
+                          CARGO.Wheighttxt.Text = height
                           CARGO.Fasetxt.Text = "0"
                           CARGO.Beartxt.Text = "30"
                           CARGO.Vbtxt.Text = "12"
@@ -104,17 +104,17 @@ Public Class JobTests
     End Sub
 
     <Theory>
-    <InlineData("differential", False, False, 3880.91, -85257.77, "On wave Displacement 5151.32", "ITERATIONS: 23", "Weights/Net Force")>
-    <InlineData("iteration", False, False, 3696.27, -80555.71, "On wave Displacement 4944.76", "ITERATIONS: 39", "Weights/Net Force")>
-    <InlineData("differential", True, True, 3880.91, -85257.77, "On wave Displacement 5177.55", "ITERATIONS: 24", "Torque/length")>
-    <InlineData("iteration", True, False, 3696.27, -80555.71, "On wave Displacement 4918.53", "ITERATIONS: 14", "Torque/length")>
+    <InlineData("differential", False, False, -2928.93, -74695.02, "On wave Displacement 5000.29", "ITERATIONS: 16", "Weights/Net Force")>
+    <InlineData("iteration", False, False, -2906.86, -74668.52, "On wave Displacement 5000.30", "ITERATIONS: 7", "Weights/Net Force")>
+    <InlineData("differential", True, True, -2928.93, -74695.02, "On wave Displacement 4999.51", "ITERATIONS: 16", "Torque/length")>
+    <InlineData("iteration", True, False, -2906.86, -74668.52, "On wave Displacement 4999.48", "ITERATIONS: 9", "Torque/length")>
     Public Sub ComputeStressBalancesTheHullOnTheWave(method As String, twist As Boolean, dynamics As Boolean, shear As Double, bending As Double, onWave As String, iterations As String, forcesTitle As String)
         Computed()
         Assert.Empty(Stressed(method, twist, dynamics))
         Ui.Run(Sub()
                    Assert.Equal("COMPLETED", CARGO.Calstxt.Text)
                    Assert.Equal(shear, Val(CARGO.Sheartxt.Text), 2)
-                   Assert.Equal("75", CARGO.ShearAt.Text)
+                   Assert.Equal("35", CARGO.ShearAt.Text)
                    Assert.Equal(bending, Val(CARGO.Bendtxt.Text), 2)
                    Assert.Equal("55", CARGO.Bendat.Text)
                    ' The second phase, when there is one, leaves its balance on display.

@@ -54,7 +54,29 @@ Public Class RuleTests
                    Options.Close()
                End Sub)
         JobTests.Stressed("differential", False)
-        Ui.Run(Sub() Assert.Equal(3880.91 * 9.81, Val(CARGO.Sheartxt.Text), 1))
+        Ui.Run(Sub() Assert.Equal(-2928.93 * 9.81, Val(CARGO.Sheartxt.Text), 1))
+    End Sub
+
+    <Fact>
+    Public Sub ALevelBoxInStillWaterFloatsEvenlyAlongItsLength()
+        Ui.LoadShip()
+        Ui.Run(Sub()
+                   CARGO.LoadToolStripMenuItem.PerformClick()
+                   For Each r In {2, 3}
+                       CARGO.dtgv1.Rows(r).SetValues(CARGO.dtgv1(0, r).Value, If(r = 2, "2000", "1200"), "50", "40", "60", "0", "4")
+                   Next
+                   CARGO.Computebtn.PerformClick()
+                   Assert.Equal("00.00", CARGO.TrimPPtxt.Text)
+               End Sub)
+        JobTests.Stressed("differential", False, height:="0")
+        Ui.Run(Sub()
+                   ' Blocks 1 to 10 lie between the stations at 0 and 100 m, their centres at 5 to 95 m.
+                   Dim buoyancy As Double() = GetType(CARGO).GetField("vols", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(CARGO)
+                   Dim inside = buoyancy.Skip(1).Take(10).ToList()
+                   For Each b In inside
+                       Assert.InRange(b, inside.Average() * 0.95, inside.Average() * 1.05)
+                   Next
+               End Sub)
     End Sub
 
     <Fact>
