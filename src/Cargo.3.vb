@@ -676,14 +676,14 @@ Partial Public Class CARGO
         lim = vols.Length - 1                 'número de elementos
         'Initialize
         Sumfbl = 0
+        ' 9.81 turns mass into weight when results are wanted in newtons, in both phases.
+        If Options.Unitlbl.Text = "Newtons" Then Multip = 9.81 Else Multip = 1
         If torsioncont < 2 Then
             ' Both arrays are recreated only in the first phase, so the second phase must
             ' follow in the same run.
             ReDim FuerzNet(lim)
             ReDim FuerzNet2(lim)
 
-            ' 9.81 turns mass into weight when results are wanted in newtons.
-            If Options.Unitlbl.Text = "Newtons" Then Multip = 9.81 Else Multip = 1
             'dividimos las cargas de peso -cargas = Fuerzas netas por unidad de área
 
             For bl = 0 To lim                      'ordena las incrementales de peso en los CG de cada segmento
@@ -722,7 +722,7 @@ Partial Public Class CARGO
             Next
             fdisp = (Sumfbl) / desplaz
             For bl = 0 To lim
-                FuerzNet2(bl) = vols(bl) - (vols(bl) * fdisp) - (PesoTOT(bl) * Multip)
+                FuerzNet2(bl) = (vols(bl) - (vols(bl) * fdisp) - PesoTOT(bl)) * Multip
 
             Next
 
@@ -778,9 +778,9 @@ Partial Public Class CARGO
         'calculo del flector
         Del_mom = BlockCG(BlockCG.Length - 1) - BlockCG(0)
         ' A straight line through zero at the first block is subtracted, with slope
-        ' Flect(BlockCG.Length - 2) over the full span, to remove the closing error. Example:
-        ' a span of 100 and a value of 50 there remove 0.5 per metre.
-        del_p = Flect(BlockCG.Length - 2) / Del_mom
+        ' Flect(BlockCG.Length - 1) over the full span, to close the curve at zero at the last
+        ' block. Example: a span of 100 and a value of 50 there remove 0.5 per metre.
+        del_p = Flect(BlockCG.Length - 1) / Del_mom
         For bl = 1 To FuerzNet.Length - 1
             xCG = BlockCG(bl)
             del_moment = del_p * (xCG - BlockCG(0))
@@ -825,6 +825,7 @@ Partial Public Class CARGO
 
 
             For bl = 0 To i - 1
+                xK = 0
                 If bl > 0 Then
                     If ff > cuads(bl - 1) And ff < cuads(bl) Then
                         xK = alfa * cuadI
@@ -833,8 +834,10 @@ Partial Public Class CARGO
                     End If
                 End If
                 ' The twist load per block is half the breadth from Ymaxtxt times the
-                ' net-force difference between the two phases, plus the load term xK.
-                tors(bl) = dy * (FuerzNet(bl) - FuerzNet2(bl)) + xK               'No demasiado correcta
+                ' net-force difference between the two phases, set with the first row, plus
+                ' the load term xK of every row whose Lcg lies in the block.
+                If j = 0 Then tors(bl) = dy * (FuerzNet(bl) - FuerzNet2(bl))               'No demasiado correcta
+                tors(bl) = tors(bl) + xK
             Next
         Next
         torsioncont = 0
@@ -898,11 +901,12 @@ Partial Public Class CARGO
             brazo = cuads(x + 1) - cuads(x)
             press1 = (1 + Ola(x) / 10 * densw) * multip
             press2 = (1 + Ola2(x) / 10 * densw) * multip
-            ' Each entry is the relative side pressure times the station spacing; the end
-            ' entries are then copied from their neighbours.
+            ' Each entry is the relative side pressure times the station spacing; entries 0,
+            ' largo and largo + 1 then take the nearest computed entry.
             PressForce(x) = brazo * (press1 - press2)      ' Presión relativa, brazos vertidos 1 en cada cuaderna
         Next
         PressForce(0) = PressForce(1)
+        PressForce(largo) = PressForce(largo - 1)
         PressForce(largo + 1) = PressForce(largo)
 
     End Sub

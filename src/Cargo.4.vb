@@ -418,7 +418,6 @@ Partial Public Class CARGO
             If op_itlimit <> 0 Then
                 If cont >= iterlimit Then
                     MsgBox("Max iterations limit= " & cont & " reached")
-                    cont = 0
                     Exit Do
                 End If
             End If
@@ -428,7 +427,6 @@ Partial Public Class CARGO
             If op_itlimit = 0 Then
                 If cont > 10000 Then
                     MsgBox("10000 iterations performed" & vbCrLf & "Select a bigger number if desired")
-                    cont = 0
                     Exit Do
                 End If
             End If
@@ -452,20 +450,21 @@ Partial Public Class CARGO
 
 
         alfac = alfa2
+        signoL = Math.Sign(incL)
 
         incL = LcG - LBW
         If Math.Abs(incL) <= precision Then Exit Sub
 
         If LBW < LcG Then dirL = 1 Else dirL = -1
 
-        alfa2 = alfa2 + dirL
+        alfa2 = alfa2 + dirL / K
 
-        ' An overshoot is detected by alfa2 itself changing sign, not by the LcG-LBW gap changing
-        ' sign. The one-degree step is then undone and replaced by 1/K, so successive overshoots
-        ' step 1, 1/2, 1/3 degree. K is never reset in this routine, so the smaller step carries
-        ' over into later calls.
-        If Math.Sign(alfa2) = -Math.Sign(alfac) Then
-            alfa2 = alfa2 - dirL
+        ' An overshoot is detected by the LcG-LBW gap changing sign since the last pass. The step
+        ' is then undone and replaced by 1/K with K one higher, and later steps keep that size, so
+        ' after successive overshoots the step is 1, 1/2, 1/3 degree. K is reset only by COMPUTE
+        ' STRESS.
+        If Math.Sign(incL) = -signoL Then
+            alfa2 = alfa2 - dirL / K
             K = K + 1
             alfa2 = alfa2 + dirL / K
         End If
@@ -543,9 +542,9 @@ Partial Public Class CARGO
             ' the first sample is compared against zero. Equal heights divide by zero, which for
             ' Double gives infinity rather than an error.
             m = (za - zant) / (delta - DY)
-            ' Compared with the previous sample's slope, not with zmax, so the kept point is the
-            ' last one whose slope grew over its neighbour's.
-            If Math.Abs(m) > Math.Abs(mant) Then
+            ' Compared with the largest slope so far, so the kept point is the one with the
+            ' largest slope.
+            If Math.Abs(m) > Math.Abs(zmax) Then
                 zmax = m
                 incd1 = xc
                 incz2 = ze
@@ -745,8 +744,8 @@ Partial Public Class CARGO
     End Sub
 
     ''' <summary>
-    ''' Rows are appended to dtgv1, not replacing existing ones. Each line must split into at least
-    ''' seven fields.
+    ''' Rows are appended to dtgv1, not replacing existing ones. A line with fewer than seven fields
+    ''' leaves the missing cells empty.
     ''' </summary>
     Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click
         Dim llave As String
@@ -767,7 +766,7 @@ Partial Public Class CARGO
 
         sLine = objReader.ReadLine
         parts = Split(sLine, Separador)
-        If sLine Is Nothing Then
+        If sLine = Nothing Then
             objReader.Close()
             MsgBox("Cargo file EMPTY")
             Exit Sub
@@ -775,6 +774,7 @@ Partial Public Class CARGO
 
 
         Do
+            ReDim Preserve parts(6)
             dtgv1.Rows.Add(parts(0), parts(1), parts(2), parts(3), parts(4), parts(5), parts(6))
             sLine = objReader.ReadLine
             parts = Split(sLine, Separador)
@@ -835,13 +835,13 @@ Partial Public Class CARGO
             If valor0 <> valor1 Then
 
 
-                fechax = (dtgv1(0, i).Value.ToString)
-                fechay = (dtgv1(1, i).Value.ToString)
-                fechaz = (dtgv1(2, i).Value.ToString)
+                fechax = Convert.ToString(dtgv1(0, i).Value)
+                fechay = Convert.ToString(dtgv1(1, i).Value)
+                fechaz = Convert.ToString(dtgv1(2, i).Value)
                 preLCG = valor0.ToString
                 incz = valor1.ToString
-                inchy = (dtgv1(5, i).Value.ToString)
-                incpz = (dtgv1(6, i).Value.ToString)
+                inchy = Convert.ToString(dtgv1(5, i).Value)
+                incpz = Convert.ToString(dtgv1(6, i).Value)
                 linea = fechax & faseW & fechay & faseW & fechaz & faseW & preLCG & faseW & incz & faseW & inchy & faseW & incpz
 
                 sw.WriteLine(linea)

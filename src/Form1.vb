@@ -352,13 +352,14 @@ Public Class Form1
         While oneline IsNot Nothing
             ' A line with T in field 6 holds the current layer's totals, and a line with ! in
             ' field 0 starts a new layer named in field 1. After either one, the next line is
-            ' taken as a cell without rechecking, so a T line must be followed by a ! line or a
-            ' cell, and a ! line by a cell.
+            ' taken as a cell without rechecking, so a T line must be followed by a ! line, a
+            ' cell or the end of the file, and a ! line by a cell.
             If myString(6) = "T" Then
                 c = c - 1
                 leer_layers(layNom_actual, capa, myString)
                 oneline = sr.ReadLine
                 myString = Split(oneline, sep)
+                If oneline Is Nothing Then Exit While
             End If
 
             If myString(0) = "!" Then
@@ -597,9 +598,10 @@ Public Class Form1
         Dim prueba, trabajo As Integer
         inf = minDisp
         sup = maxDisp
+        trabajo = hyY
         ' Rows must be in ascending displacement: prueba ends as the last row below the target and
         ' trabajo as the first row above it. A target equal to a table entry is bracketed by its
-        ' neighbours; at the minimum diff1 is 0 and row 0 is returned.
+        ' neighbours; at the minimum diff1 is 0 and row 0 is returned, at the maximum the last row.
         For r = 0 To hyY
             If hydrost(r, 5) < desipresar Then
                 inf = hydrost(r, 5)
@@ -631,7 +633,7 @@ Public Class Form1
 
     ''' <summary>
     ''' The parameter hides the desplaz field. Unlike find_hydrost there is no range check, and inf
-    ''' and sup start at 0.
+    ''' and sup start at 0. A displacement equal to a row's is taken from that row.
     ''' </summary>
     Public Sub stabilityKN(ByVal desplaz As Double)
         Dim ld, ll As Double
@@ -645,7 +647,7 @@ Public Class Form1
             End If
         Next
         For v = KNy To 0 Step -1
-            If KN(v, 0) > desplaz Then
+            If KN(v, 0) >= desplaz Then
                 sup = KN(v, 0)
                 trabajo = v
             End If
@@ -777,9 +779,10 @@ Public Class Form1
         Dim mr As Double = Val(CARGO.GZMtxt.Text)
         Dim dr As Double
         For i As Integer = 2 To KNx
-            ' Uses the desplaz field set by pesos_inicial, not the value passed to stabilityKN.
-            mpant = desplaz * GZM(i)
-            mp = desplaz * GZM(i - 1)
+            ' The righting moment is taken with the loaded displacement that Compute shows, not
+            ' the desplaz field, which pesos_inicial sets to the lightship weight.
+            mpant = Val(CARGO.disptxt.Text) * GZM(i)
+            mp = Val(CARGO.disptxt.Text) * GZM(i - 1)
             If mp < mr And mpant > mr Then
                 dpp = KN(0, i)
                 dp = KN(0, i - 1)
@@ -788,7 +791,7 @@ Public Class Form1
 
         Next
         mpp = (mpant - mp) / (dpp - dp)
-        m = mpant / mpp
+        m = (mpant - mr) / mpp
         dr = Val(CARGO.Heeltxt.Text) + (dpp - m)
         CARGO.DYNtxt.Text = dr
     End Sub

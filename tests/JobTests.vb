@@ -14,14 +14,14 @@ Public Class JobTests
     End Function
 
     ''' <summary>COMPUTE STRESS on a wave 100 m long and 4 m high (or as given), with a 5 % relative tolerance.</summary>
-    Friend Shared Function Stressed(method As String, twist As Boolean, Optional dynamics As Boolean = False, Optional height As String = "4") As List(Of String)
+    Friend Shared Function Stressed(method As String, twist As Boolean, Optional dynamics As Boolean = False, Optional height As String = "4", Optional length As String = "100") As List(Of String)
         Return Ui.Run(Sub()
                           If method = "iteration" Then Options.Iterationrb.Checked = True
                           Options.Bendchk.Checked = twist
                           Options.Dynchk.Checked = dynamics
                           Options.CheckBox2.Checked = True
                           Options.Reltxt.Text = "5"
-                          CARGO.Wlengthtxt.Text = "100"
+                          CARGO.Wlengthtxt.Text = length
                           CARGO.Wheighttxt.Text = height
                           CARGO.Fasetxt.Text = "0"
                           CARGO.Beartxt.Text = "30"
@@ -97,17 +97,17 @@ Public Class JobTests
                    Assert.Equal(0.0, Val(CARGO.Heeltxt.Text), 6)
                    Assert.Equal(11400.0, Val(CARGO.Avltxt.Text), 6)
                    ' GZ(30) = KN 8.9089 (interpolated) - 5.2 sin 30.
-                   Dim gz As Double() = GetType(Form1).GetField("GZM", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Form1)
+                   Dim gz As Double() = Ui.Field(Form1, "GZM")
                    Assert.Equal(6.3089, gz(4), 3)
                    Assert.True(Waves.Visible)
                End Sub)
     End Sub
 
     <Theory>
-    <InlineData("differential", False, False, -2928.93, -74695.02, "On wave Displacement 5000.29", "ITERATIONS: 16", "Weights/Net Force")>
-    <InlineData("iteration", False, False, -2906.86, -74668.52, "On wave Displacement 5000.30", "ITERATIONS: 7", "Weights/Net Force")>
-    <InlineData("differential", True, True, -2928.93, -74695.02, "On wave Displacement 4999.51", "ITERATIONS: 16", "Torque/length")>
-    <InlineData("iteration", True, False, -2906.86, -74668.52, "On wave Displacement 4999.48", "ITERATIONS: 9", "Torque/length")>
+    <InlineData("differential", False, False, -2928.93, -76453.67, "On wave Displacement 5000.29", "ITERATIONS: 16", "Weights/Net Force")>
+    <InlineData("iteration", False, False, -2906.86, -76441.43, "On wave Displacement 5000.30", "ITERATIONS: 7", "Weights/Net Force")>
+    <InlineData("differential", True, True, -2928.93, -76453.67, "On wave Displacement 4999.51", "ITERATIONS: 16", "Torque/length")>
+    <InlineData("iteration", True, False, -2906.86, -76441.43, "On wave Displacement 4999.48", "ITERATIONS: 9", "Torque/length")>
     Public Sub ComputeStressBalancesTheHullOnTheWave(method As String, twist As Boolean, dynamics As Boolean, shear As Double, bending As Double, onWave As String, iterations As String, forcesTitle As String)
         Computed()
         Assert.Empty(Stressed(method, twist, dynamics))
@@ -117,6 +117,9 @@ Public Class JobTests
                    Assert.Equal("35", CARGO.ShearAt.Text)
                    Assert.Equal(bending, Val(CARGO.Bendtxt.Text), 2)
                    Assert.Equal("55", CARGO.Bendat.Text)
+                   ' The bending curve is closed at zero at the last block (105 m).
+                   Dim moments As Double() = Ui.Field(CARGO, "Flect")
+                   Assert.Equal(0.0, moments(moments.Length - 2), 6)
                    ' The second phase, when there is one, leaves its balance on display.
                    Assert.Equal(onWave, CARGO.DespWtxt.Text)
                    Assert.Equal(iterations, CARGO.Itertxt.Text)
@@ -148,9 +151,10 @@ Public Class JobTests
                    CARGO.LoadToolStripMenuItem.PerformClick()
                    CARGO.dtgv1.CurrentCell = CARGO.dtgv1(0, 3)
                    CARGO.DelLoadbtn.PerformClick()
+                   CARGO.dtgv1(5, 2).Value = Nothing
                    CARGO.SaveToolStripMenuItem1.PerformClick()
                End Sub)
-        Assert.Equal({"Hold1;2000;45;30;60;0;4"}, IO.File.ReadAllLines(IO.Path.Combine(folder, "Cargo.csv")))
+        Assert.Equal({"Hold1;2000;45;30;60;;4"}, IO.File.ReadAllLines(IO.Path.Combine(folder, "Cargo.csv")))
     End Sub
 
     <Fact>

@@ -77,6 +77,11 @@ Friend Module Ui
             End Sub)
     End Sub
 
+    ''' <summary>A private field of a form, as the computations left it.</summary>
+    Function Field(form As Object, name As String) As Object
+        Return form.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+    End Function
+
     ''' <summary>A copy of the test ship folder, so that saved files stay apart.</summary>
     Function ShipFolder() As String
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "ship-" & Guid.NewGuid().ToString("N"))
