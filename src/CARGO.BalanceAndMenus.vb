@@ -4,19 +4,14 @@ Partial Public Class CARGO
    Inherits System.Windows.Forms.Form
 
     Public Sub Plotea_Ola(ByVal faseW As Double, ByVal L As Double, ByVal h As Double, ByVal incz As Double, ByVal incalfa As Double, ByVal flag0 As Integer)
-        Dim i As Double
-        Dim wish As Double
         Dim n As Integer
-        Dim A, B, C, x, xquad, area, xcero, RA, RB, RC, D, RD, RE As Double
+        Dim A, B, C, x, xquad, xcero, RA, RB, RC As Double
 
         n = cuads.Length - 1
         Dim Lrel As Double
         Dim pi As Double = Math.PI
-        Dim rotacion As Double
-        Dim alfa As Double
 
 
-        rotacion = incalfa * pi / 180
         ' flag0 = 0 or L = 0 both give h = 0, a flat wave one hull length long. L = 0 must be
         ' caught here because Lrel divides by it.
         If flag0 = 0 Then
@@ -51,9 +46,6 @@ Partial Public Class CARGO
             RB = -C * Math.Sin(xcero + faseW)
             RC = C * Math.Cos(xcero + faseW)
 
-            RD = xcero * Math.Sin(rotacion) + RC * Math.Cos(rotacion)
-            RE = RD + incz
-
             Chart2.Series("BJ").Points.AddXY(RA + RB, RC)
         Next x
 
@@ -63,18 +55,13 @@ Partial Public Class CARGO
     ''' trough swap; BJ2 uses the given phase.
     ''' </summary>
     Public Sub Plotea_OlaTwist(ByVal faseW As Double, ByVal L As Double, ByVal h As Double, ByVal incz As Double, ByVal incalfa As Double, ByVal flag0 As Integer)
-        Dim i As Double
-        Dim wish As Double
         Dim n As Integer
-        Dim A, B, C, x, xquad, area, xcero, RA, RB, RC, D, RD, RE As Double
+        Dim A, B, C, x, xquad, xcero, RA, RB, RC As Double
 
         n = cuads.Length - 1
         Dim Lrel As Double
         Dim pi As Double = Math.PI
-        Dim rotacion As Double
-        Dim alfa As Double
 
-        rotacion = incalfa * pi / 180
         If flag0 = 0 Then
             L = 0
         End If
@@ -102,9 +89,6 @@ Partial Public Class CARGO
             RB = -C * Math.Sin(xcero + (faseW - pi))
             RC = C * Math.Cos(xcero + (faseW - pi))
 
-            RD = xcero * Math.Sin(rotacion) + RC * Math.Cos(rotacion)
-            RE = RD + incz
-
             Chart2.Series("BJ").Points.AddXY(RA + RB, RC)
         Next x
 
@@ -116,9 +100,6 @@ Partial Public Class CARGO
             RA = B * xcero
             RB = -C * Math.Sin(xcero + faseW)
             RC = C * Math.Cos(xcero + faseW)
-
-            RD = xcero * Math.Sin(rotacion) + RC * Math.Cos(rotacion)
-            RE = RD + incz
             Chart2.Series("BJ2").Points.AddXY(RA + RB, RC)
         Next x
 
@@ -215,7 +196,7 @@ Partial Public Class CARGO
         Dim desz, cocientez, incL, wishL, alfa, alfa2 As Double
 
         Dim cont, iterlimit As Integer
-        Dim Surp, PcoefiL, err2, Lges, alfa0 As Double
+        Dim Surp, PcoefiL, Lges, alfa0 As Double
         cont = 0
         Dim error_rel As Double
 
@@ -343,7 +324,7 @@ Partial Public Class CARGO
     ''' adjusts the angle, instead of steps scaled from the remaining gap.
     ''' </summary>
     Sub iteracion_iteracion(ByVal fase As Double, ByVal L As Double, ByVal h As Double, ByVal inch As Double, ByVal rot As Double, ByVal flag0 As Integer)
-        Dim desz, cocientez, wishL, cocienteL, err1 As Double
+        Dim desz, cocientez As Double
         Dim cont As Integer
         Dim iterlimit As Double
 
@@ -380,7 +361,6 @@ Partial Public Class CARGO
         cocientez = desz / (100 * Surp)
 
         'gradiante
-        Dim PcoefiZ As Double
 
         ' err2 is the tolerance expressed as a vertical offset, so each pass moves the offset by
         ' one tolerance toward the sign of desz.
@@ -413,7 +393,6 @@ Partial Public Class CARGO
             ' The direction comes from desz at this pass. While the angle is still converging, the
             ' offset can therefore alternate by err2 between passes.
             cocientez = cocientez + err2 * dir
-            err1 = desz
 
             If op_itlimit <> 0 Then
                 If cont >= iterlimit Then
@@ -446,10 +425,9 @@ Partial Public Class CARGO
     ''' changes once the LcG-LBW gap is within precision.
     ''' </summary>
     Sub Rotacion_Ola(ByVal pasoR As Double)
-        Dim i, wishL, cocienteL, alfac, signoL, dirL As Double
+        Dim signoL, dirL As Double
 
 
-        alfac = alfa2
         signoL = Math.Sign(incL)
 
         incL = LcG - LBW
@@ -472,9 +450,9 @@ Partial Public Class CARGO
     End Sub
 
     Sub wave_motion()
-        Dim ec, tetah, Ena, Enb, Wlength, Fase, alphaola, Lrel, A, B, C, P, Q, D, E, F, laz, lay, ainc, binc, cinc, x, a0l, a0b, a0h, angulo As Double
-        Dim m, Whn, WL, wh, Xc, y, z, za, zb, xf As Double
-        Dim n, i, t, n0, t1, t2 As Integer
+        Dim ec, Wlength, Fase, Lrel, C, P, x As Double
+        Dim m, WL, wh, Xc, y, za As Double
+        Dim n As Integer
 
 
         Dim Vel, Beart, Vel_wave As Double
@@ -487,12 +465,9 @@ Partial Public Class CARGO
         ' Deep-water wave speed in knots from the wavelength. 3.03*sqrt(L/1.56) is about
         ' 2.43*sqrt(L), so a wavelength of 100 gives about 24.3 knots.
         WL = 3.03 * Math.Sqrt((Wlength / 1.56))
-        Whn = Math.Sqrt(Wlength / 1.56)
 
 
-        alphaola = wh / (0.5 * Wlength)
 
-        t = 0
         za = 0
         Lrel = cuads(n) / Wlength
 
@@ -509,24 +484,20 @@ Partial Public Class CARGO
         Vel_wave = WL * Math.Cos(Math.PI * Beart / 180)
         VWx = (Vel + Vel_wave) * 1852 / 3600
 
-        Dim alfa, ze, ze1, ze2, zant As Double
-        Dim dif As Double
+        Dim ze, zant As Double
 
         P = Wlength / (2 * Math.PI)
         C = wh / 2  ' HALF WAVE HEIGHT
         za = 0
-        zb = a0b
         Dim DY As Double = 0
         Dim delta As Double = 0
         m = 0
-        Dim mant As Double = 0
         Dim zmax, incd1, incz2, incc1, incc2, zinc1, zinc2, inca, incb, xquad As Double
 
 
         For xquad = 0 To cuads(n) Step cuads(n) / 100
             zant = za
             DY = delta
-            mant = m
             x = xquad - cuads(n) / 2
             ' Same phase mapping as Plotea_Ola: xc is x scaled so one wavelength spans 2*pi.
             xc = x * 2 * ec / cuads(n)
@@ -552,7 +523,6 @@ Partial Public Class CARGO
         Next
 
 
-        angulo = 0
         incc1 = incd1 - VWx / 2
         incc2 = incd1 + VWx / 2
 
@@ -814,9 +784,9 @@ Partial Public Class CARGO
     ''' separator from Options is held in faseW.
     ''' </summary>
     Sub guardar_carga()
-        Dim fechax, fechay, fechaz, inchy, incz, mLCG, incpz, preLCG As String
-        Dim bx, by, Sust, valor0, valor1, bz As Double
-        Dim ci, cj, n, i, j, ck As Integer
+        Dim fechax, fechay, fechaz, inchy, incz, incpz, preLCG As String
+        Dim valor0, valor1 As Double
+        Dim n, i As Integer
         Dim linea, faseW As String
         n = dtgv1.RowCount
 

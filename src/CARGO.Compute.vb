@@ -62,7 +62,7 @@ Partial Public Class CARGO
     End Sub
 
     Private Sub Stresstxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stresstxt.Click
-        Dim L, h, incalfa As Double
+        Dim L, h As Double
         Dim c As Double
 
         Despw = 0
@@ -222,17 +222,12 @@ Partial Public Class CARGO
 
     Public Sub calcula_grid()
         Dim ppg0, Weight As Double
-        Dim MomTot, PpgTot, IncMom, IncPesoMas, TotPeso, MomNeto, pesototal, PesoCG As Double
-        Dim IncIN As Double
-        Dim x, j, nump, numligasign As Integer
-        Dim Jpos2, Jpos0, Jpos1, total As Integer
-        Dim cols, rows As Integer
+        Dim MomTot, PpgTot, TotPeso, MomNeto, PesoCG As Double
+        Dim x As Integer
+        Dim rows As Integer
         Dim ppg1, ppg2 As Double
-        Dim aux, CGcarga As Double
-        Dim TextoCarg As String
-        Dim Xpos As Integer
+        Dim CGcarga As Double
 
-        cols = dtgv1.ColumnCount
         rows = dtgv1.RowCount
 
 
@@ -281,14 +276,14 @@ Partial Public Class CARGO
     Public Sub reparte_carga(ByVal Ppg1 As Double, ByVal Ppg0 As Double, ByVal Ppg2 As Double, ByVal peso As Double)
         'xa es la primera posición a la izquierda de Ppg1
         'el peso se distribuye entre Ppg1 y Ppg2
-        Dim x0, x1, x2, xini, xfin As Double
-        Dim grad, Ppgaux As Double
-        Dim i, t, numferrys, nump, pcm As Integer
+        Dim x1, x2, xini As Double
+        Dim Ppgaux As Double
+        Dim i, t, nump, pcm As Integer
         Dim Jpos1, Jpos2 As Integer
         Dim Xbase() As Double
-        Dim p, p1, p2, intlong As Double
-        Dim Pi, Pf, ip As Double
-        Dim r1, r2, A, B As Double
+        Dim p, intlong As Double
+        Dim Pi, Pf As Double
+        Dim A, B As Double
 
         Ppgaux = Ppg1
         ' The ends are swapped so Ppg1 is always the lower position, and Ppg0 is then measured
@@ -465,15 +460,10 @@ Partial Public Class CARGO
 
 
     Public Sub ecuacion_Ola(ByVal faseW As Double, ByVal L As Double, ByVal h As Double, ByVal incz As Double, ByVal incalfa As Double, ByVal flag0 As Integer)
-        Dim pos As Double
         Dim argS, AmplW, SinxL, Heeldeg As Double
         Dim nseccion As Integer
-        Dim mediaespera As Double
         Dim SinOla2 As Double
         Dim pierdolinea0 As Double
-        Dim apert As Double
-        Dim I1 As Double
-        Dim pierdolinea As Double
         Dim x, pi As Double
         Dim x2 As Double
         Dim r As Double
@@ -501,7 +491,6 @@ Partial Public Class CARGO
 
         AmplW = cuads(nseccion) / L
         argS = pi * AmplW
-        pos = L / (2 * pi)
         ' Half the height is the amplitude, so crest to trough equals h.
         SinxL = h / 2                                'Amplitud Ola función seno
         Chart2.ChartAreas(0).AxisX.Minimum = cuads(0) - cuads(nseccion) / 2
@@ -513,7 +502,6 @@ Partial Public Class CARGO
             ' length) * 2π / L. Example: L 100 and a station 25 m forward of midship give x =
             ' π/2.
             x = PLio * 2 * argS / cuads(cuads.Length - 1)
-            pierdolinea = pos * x - SinxL * Math.Sin(x + faseW)
             pierdolinea0 = SinxL * Math.Cos(x + faseW)
 
             r = x * Math.Sin(Heeldeg) + pierdolinea0 * Math.Cos(Heeldeg) + incz
@@ -531,16 +519,12 @@ Partial Public Class CARGO
     End Sub
 
     Public Sub corte_casco()
-        Dim i, j, x As Integer
-        Dim altura, incr, Mbaos, xinf, Saux, mbaosinf, dbaosinf, mbaosI, quedan As Double
-        Dim xdif, ydif, dbaosI, amplix As Double
-        Dim sim As Boolean
-        Dim calado, areaUSD As Double
+        Dim j, x As Integer
+        Dim altura, Saux, mbaosinf, dbaosinf, mbaosI, quedan As Double
+        Dim ydif, dbaosI As Double
+        Dim calado As Double
 
-        Dim pierdolinea As Double
         Dim apert As Double
-        Dim I1 As Double
-        Dim pierdolinea0 As Double
         Dim areaB As Double
 
         calado = Val(dtgv2.Item(0, 0).Value)       'trim draft in metros
@@ -574,7 +558,6 @@ Partial Public Class CARGO
                         End If
                     Next
                     ydif = altura - dbaosinf
-                    xdif = altura - dbaosI
                     apert = dbaosI - dbaosinf
                     ' This is linear interpolation between two draft rows. Example: drafts 2
                     ' and 4 with areas 10 and 30 give 20 at altura 3.
@@ -597,11 +580,10 @@ Partial Public Class CARGO
 
     Public Sub Volumen_Carena(ByVal flag0 As Integer)
         Dim a, E As Integer
-        Dim p As String
-        Dim Differ, Wsup, Summa, summaMOM, sum As Double
-        Dim dif, Mom, ValueTot, Vol, densw As Double
-        Dim AreaM, AreaM1, Areatot, Volteo, VolteoTot As Double
-        Dim TotArea, TotVolteo, Value, Area0, K As Double
+        Dim Differ, Summa As Double
+        Dim dif, Mom, ValueTot, densw As Double
+        Dim AreaM, AreaM1 As Double
+        Dim Value, Area0 As Double
 
         ' Pass 0 starts with a factor of 1 so the raw still-water volume can be measured.
         If flag0 = 0 Then FcorreccionDesp = 1
@@ -670,8 +652,8 @@ Partial Public Class CARGO
     ''' </summary>
     Public Sub Fuerza_Neta(ByVal torsioncont As Object)
         Dim bl As Integer
-        Dim fbl, Multip, allow, Sumfbl As Double
-        Dim lim, Sumvols, fdisp, neta, desp2, despcont As Double
+        Dim Multip, Sumfbl As Double
+        Dim lim, fdisp As Double
 
         lim = vols.Length - 1                 'número de elementos
         'Initialize
@@ -687,7 +669,6 @@ Partial Public Class CARGO
             'dividimos las cargas de peso -cargas = Fuerzas netas por unidad de área
 
             For bl = 0 To lim                      'ordena las incrementales de peso en los CG de cada segmento
-                allow = BlockCG(bl)
 
                 FuerzNet(bl) = vols(bl) - PesoTOT(bl)      'Positivo echa hacia arriba
             Next
@@ -710,7 +691,6 @@ Partial Public Class CARGO
         Else 'aplica cuando hay bende para calcula la segunda posición
 
             For bl = 0 To lim                      'ordena las incrementales de peso en los CG de cada 
-                allow = BlockCG(bl)
 
                 FuerzNet2(bl) = vols(bl) - PesoTOT(bl)
 
@@ -732,15 +712,14 @@ Partial Public Class CARGO
 
     Public Sub Cortantes()
 
-        Dim bl, xK As Integer
-        Dim avant, area, Shear, ShearMx, xCG As Double
-        Dim del_area, del_y, Del_mom, shearm As Double
+        Dim bl As Integer
+        Dim Shear, ShearMx, xCG As Double
+        Dim del_area, del_y As Double
 
         ReDim Cort(BlockCG.Length)
         Cort(0) = 0
         Shear = 0
         ShearMx = 0
-        Dim del_moment As Double
         xCG = BlockCG(0)
         ' Shear is the running trapezoid integral of net force over the block centre
         ' positions; the largest absolute value and its position are kept.
@@ -760,8 +739,8 @@ Partial Public Class CARGO
     End Sub
 
     Public Sub Flectores()
-        Dim bl, fbl As Integer
-        Dim xCG, area, del_y, del_p, Del_mom, del_moment, shearm, ShearMx, xK As Double
+        Dim bl As Integer
+        Dim xCG, area, del_y, del_p, Del_mom, del_moment, ShearMx, xK As Double
 
         ReDim Flect(BlockCG.Length)
         Flect(0) = 0
@@ -798,11 +777,8 @@ Partial Public Class CARGO
 
 
     Public Sub torsion()
-        Dim dy, alfa, ff, torsi, xK As Double
-        Dim dp1, dp2 As Double
-        Dim I1 As Double
-        Dim pierdoline As Double
-        Dim j, bl, i, x As Integer
+        Dim dy, alfa, ff, xK As Double
+        Dim j, bl, i As Integer
         Dim fila As Integer
         Dim cuadI As Double
 
@@ -812,7 +788,6 @@ Partial Public Class CARGO
         'en aguas tranquilas da cero
         'Cuando da cero es que no escora, da un poco de dispersión 
         fila = dtgv1.RowCount
-        i = vols.Length
         dy = Val(Ymaxtxt.Text) / 2                              'Anchura máxima/2 la ab suele coindicir
         i = vols.Length - 1
         ReDim tors(i)
@@ -846,9 +821,8 @@ Partial Public Class CARGO
     End Sub
 
     Public Sub Cumulative_Tors()
-        Dim del_x, del_alfa2, Torsc2, xk, Del_moment, torsm2, torsMx2, XC2 As Double
-        Dim torsT2, largo, xCGi, xCGf As Double
-        Dim bl, posmit, ffc, fak, fact As Integer
+        Dim del_x, del_alfa2, Torsc2, XC2 As Double
+        Dim bl, ffc, fact As Integer
         Dim xKtors As Double
         ReDim torsT(BlockCG.Length)
         torsT(0) = 0
@@ -865,8 +839,6 @@ Partial Public Class CARGO
         Next
 
         'denominado de la fórmula, es el CG del barco + la eslora /2 calculada con las cuadernas
-        posmit = Int(BlockCG.Length / 2)
-        fak = 0
         fact = Int(BlockCG.Length - 1)
 
         For bl = 1 To BlockCG.Length - 1
@@ -886,7 +858,7 @@ Partial Public Class CARGO
 
     Public Sub Lateral_Bend_Pressures()
         Dim x As Integer
-        Dim largo, brazo, Presi, AreaLat, densw, multip, press1, press2 As Double
+        Dim largo, brazo, densw, multip, press1, press2 As Double
 
         largo = areas.Length - 1
 

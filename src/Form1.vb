@@ -80,7 +80,7 @@ Public Class Form1
     End Sub
     Public Sub LeerBonj(ByVal newfile As String)
         TextBox1.Text = newfile
-        Dim myString() As String = New String(2) {}
+        Dim myString() As String
         Dim extEst As Integer
         Dim en As String
         Dim myString2() As String
@@ -112,7 +112,6 @@ Public Class Form1
         ReDim bonj(extEst - 1, ext)
         CARGO.construye_Bonj(extEst - 1, ext)
         ReDim cuads(ext - 1)
-        ReDim myString2(ext)
         ReDim ola(ext)
 
 
@@ -174,7 +173,7 @@ Public Class Form1
     End Sub
     Public Sub leer_Hydrost(ByVal newfile As String)
         TextBox2.Text = newfile
-        Dim myString() As String = New String(2) {}
+        Dim myString() As String
         Dim extEst As Integer
         Dim en As String
         Dim myString2() As String
@@ -204,7 +203,6 @@ Public Class Form1
         ' ascending order.
         ReDim hydrost(extEst, ext)
         ReDim hydrostC(ext)
-        ReDim myString2(ext)
 
         While oneline IsNot Nothing
             oneline = sr.ReadLine
@@ -233,7 +231,7 @@ Public Class Form1
     End Sub
     Public Sub leer_cross(ByVal newfile As String)
         TextBox3.Text = newfile
-        Dim myString() As String = New String(2) {}
+        Dim myString() As String
         Dim extEst As Integer
         Dim en As String
         Dim myString2() As String
@@ -263,7 +261,6 @@ Public Class Form1
         ' column 0 and KN for each angle.
         ReDim KN(extEst, ext)
         ReDim KNC(ext)
-        ReDim myString2(ext)
 
         While oneline IsNot Nothing
             oneline = sr.ReadLine
@@ -312,9 +309,8 @@ Public Class Form1
         desplaz = SUMvol
     End Sub
     Public Sub Leer_PropWeights(ByVal newfile As String)
-        Dim myString() As String = New String(2) {}
+        Dim myString() As String
         Dim x As Integer
-        Dim myString2() As String = New String(1) {}
         Dim capa As Integer
         Dim layNom_actual As String
         Dim filewithpath As String
@@ -527,8 +523,6 @@ Public Class Form1
     Public Sub Totalizar_peso()
         Dim peso_total As Double
         Dim cols As Integer
-        Dim renglones As Integer
-        renglones = UBound(pesoblock, 1)
         cols = UBound(pesoblock, 2)
 
         ReDim pesosum(cols)
