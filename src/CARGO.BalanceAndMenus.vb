@@ -202,15 +202,15 @@ Partial Public Class CARGO
 
         ' The relative tolerance is a percentage of desplaz: 5000 at 5% gives err 250. If neither
         ' box is checked and torsioncont is 2, err keeps whatever value it already held.
-        If FreeShipStress1files.Options.CheckBox2.Checked = True Then
+        If FreeShipStress1files.Options.Relchk.Checked = True Then
             error_rel = Val(FreeShipStress1files.Options.Reltxt.Text)
             err = desplaz * error_rel / 100
-        ElseIf FreeShipStress1files.Options.CheckBox3.Checked = True Then
+        ElseIf FreeShipStress1files.Options.Abschk.Checked = True Then
             err = Val(FreeShipStress1files.Options.Abstxt.Text)
         ElseIf torsioncont <> 2 Then
             MsgBox("No ERROR configuration" & vbCrLf & " Set to relative 5%")
             err = desplaz * 5 / 100
-            FreeShipStress1files.Options.CheckBox2.Checked = True
+            FreeShipStress1files.Options.Relchk.Checked = True
             FreeShipStress1files.Options.Reltxt.Text = "5"
         End If
         cont = 0
@@ -337,15 +337,15 @@ Partial Public Class CARGO
         cont = 0
         Dim error_rel As Double
 
-        If FreeShipStress1files.Options.CheckBox2.Checked = True Then
+        If FreeShipStress1files.Options.Relchk.Checked = True Then
             error_rel = Val(FreeShipStress1files.Options.Reltxt.Text)
             err = desplaz * error_rel / 100
-        ElseIf FreeShipStress1files.Options.CheckBox3.Checked = True Then
+        ElseIf FreeShipStress1files.Options.Abschk.Checked = True Then
             err = Val(FreeShipStress1files.Options.Abstxt.Text)
         ElseIf torsioncont <> 2 Then
             MsgBox("No ERROR configuration" & vbCrLf & " Set to relative 5%")
             err = desplaz * 5 / 100
-            FreeShipStress1files.Options.CheckBox2.Checked = True
+            FreeShipStress1files.Options.Relchk.Checked = True
             FreeShipStress1files.Options.Reltxt.Text = "5"
         End If
 
@@ -586,13 +586,13 @@ Partial Public Class CARGO
 
     End Sub
 
-    Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
     End Sub
 
     ''' <summary>
     ''' End stops the process at once; no closing handlers run.
     ''' </summary>
-    Private Sub QuitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem1.Click
+    Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
         End
     End Sub
 
@@ -602,10 +602,10 @@ Partial Public Class CARGO
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handler loads data: separator first, then folder, then the four CSV
-    ''' tables, then the initial weights and condition.
+    ''' Loads the ship: separator first, then folder, then the four CSV tables, then the initial
+    ''' weights and condition.
     ''' </summary>
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+    Private Sub NewToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
 
 
         Dim llave As String
@@ -650,7 +650,7 @@ Partial Public Class CARGO
         Options.Show()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Meshbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Meshbtn.Click
         Panel6.Show()
         ' Each mesh size is the extent's maximum minus its minimum.
         Mlengthtxt.Text = (Val(Xmaxtxt.Text) - Val(Xmintxt.Text)).ToString
@@ -658,7 +658,7 @@ Partial Public Class CARGO
         Mheighttxt.Text = (Val(Zmaxtxt.Text) - Val(Zmintxt.Text)).ToString
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Hidebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Hidebtn.Click
         Panel6.Hide()
     End Sub
 
@@ -671,7 +671,7 @@ Partial Public Class CARGO
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Particularsbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Particularsbtn.Click
         Dim llave As String
         llave = PATHxtxt.Text
         Process.Start("notepad.exe", llave & "\Design.txt")

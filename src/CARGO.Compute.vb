@@ -25,7 +25,7 @@ Partial Public Class CARGO
             Exit Sub
         End If
 
-        ' Stresstxt_Click refuses to run until this flag is set, so stress results always use
+        ' Stressbtn_Click refuses to run until this flag is set, so stress results always use
         ' the loads from a Compute.
         If cargado = 0 Then cargado = 1
 
@@ -61,7 +61,7 @@ Partial Public Class CARGO
 
     End Sub
 
-    Private Sub Stresstxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stresstxt.Click
+    Private Sub Stressbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stressbtn.Click
         Dim L, h As Double
         Dim c As Double
 
@@ -206,7 +206,7 @@ Partial Public Class CARGO
 
     End Sub
 
-    Private Sub Addloadtxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Addloadbtn.Click
+    Private Sub Addloadbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Addloadbtn.Click
 
         dtgv1.Rows.Insert(dtgv1.CurrentCell.RowIndex)
     End Sub

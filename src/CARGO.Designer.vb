@@ -98,7 +98,7 @@ Partial Class CARGO
         Me.Wfaselbl = New System.Windows.Forms.Label()
         Me.Fasetxt = New System.Windows.Forms.TextBox()
         Me.Label22 = New System.Windows.Forms.Label()
-        Me.Stresstxt = New System.Windows.Forms.Button()
+        Me.Stressbtn = New System.Windows.Forms.Button()
         Me.Beartxt = New System.Windows.Forms.TextBox()
         Me.Label20 = New System.Windows.Forms.Label()
         Me.Whlbl = New System.Windows.Forms.Label()
@@ -115,18 +115,18 @@ Partial Class CARGO
         Me.PATHxtxt = New System.Windows.Forms.TextBox()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.NewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.QuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CsvToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TxtToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.QuitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.QuitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CargoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LoadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ViewsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TabulatedStabilityToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MeshPropertiesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShipsParticularsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -162,7 +162,7 @@ Partial Class CARGO
         Me.Label28 = New System.Windows.Forms.Label()
         Me.Mlengthtxt = New System.Windows.Forms.TextBox()
         Me.Label27 = New System.Windows.Forms.Label()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Hidebtn = New System.Windows.Forms.Button()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Label24 = New System.Windows.Forms.Label()
@@ -184,8 +184,8 @@ Partial Class CARGO
         Me.Calculolbl = New System.Windows.Forms.Label()
         Me.extensionlbl = New System.Windows.Forms.Label()
         Me.Errortxt = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.Meshbtn = New System.Windows.Forms.Button()
+        Me.Particularsbtn = New System.Windows.Forms.Button()
         Me.Itertxt = New System.Windows.Forms.TextBox()
         Me.GZMtxt = New System.Windows.Forms.TextBox()
         Me.DYNtxt = New System.Windows.Forms.TextBox()
@@ -881,7 +881,7 @@ Partial Class CARGO
         Me.Panel3.Controls.Add(Me.Wfaselbl)
         Me.Panel3.Controls.Add(Me.Fasetxt)
         Me.Panel3.Controls.Add(Me.Label22)
-        Me.Panel3.Controls.Add(Me.Stresstxt)
+        Me.Panel3.Controls.Add(Me.Stressbtn)
         Me.Panel3.Controls.Add(Me.Beartxt)
         Me.Panel3.Controls.Add(Me.Label20)
         Me.Panel3.Controls.Add(Me.Whlbl)
@@ -952,16 +952,16 @@ Partial Class CARGO
         Me.Label22.TabIndex = 25
         Me.Label22.Text = "Phase:"
         '
-        'Stresstxt
+        'Stressbtn
         '
-        Me.Stresstxt.BackColor = System.Drawing.Color.YellowGreen
-        Me.Stresstxt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Stresstxt.Location = New System.Drawing.Point(3, 156)
-        Me.Stresstxt.Name = "Stresstxt"
-        Me.Stresstxt.Size = New System.Drawing.Size(190, 23)
-        Me.Stresstxt.TabIndex = 24
-        Me.Stresstxt.Text = "COMPUTE STRESS"
-        Me.Stresstxt.UseVisualStyleBackColor = False
+        Me.Stressbtn.BackColor = System.Drawing.Color.YellowGreen
+        Me.Stressbtn.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Stressbtn.Location = New System.Drawing.Point(3, 156)
+        Me.Stressbtn.Name = "Stressbtn"
+        Me.Stressbtn.Size = New System.Drawing.Size(190, 23)
+        Me.Stressbtn.TabIndex = 24
+        Me.Stressbtn.Text = "COMPUTE STRESS"
+        Me.Stressbtn.UseVisualStyleBackColor = False
         '
         'Beartxt
         '
@@ -1111,7 +1111,7 @@ Partial Class CARGO
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FilesToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.WaveToolStripMenuItem, Me.CargoToolStripMenuItem, Me.HelpToolStripMenuItem, Me.ViewsToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FilesToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.WaveToolStripMenuItem, Me.CargoToolStripMenuItem, Me.HelpToolStripMenuItem, Me.DataToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1192, 24)
@@ -1120,23 +1120,23 @@ Partial Class CARGO
         '
         'FilesToolStripMenuItem
         '
-        Me.FilesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripMenuItem, Me.QuitToolStripMenuItem, Me.QuitToolStripMenuItem1})
+        Me.FilesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.SaveToolStripMenuItem, Me.QuitToolStripMenuItem})
         Me.FilesToolStripMenuItem.Name = "FilesToolStripMenuItem"
         Me.FilesToolStripMenuItem.Size = New System.Drawing.Size(35, 20)
         Me.FilesToolStripMenuItem.Text = "File"
         '
+        'NewToolStripMenuItem
+        '
+        Me.NewToolStripMenuItem.Name = "NewToolStripMenuItem"
+        Me.NewToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.NewToolStripMenuItem.Text = "New"
+        '
         'SaveToolStripMenuItem
         '
+        Me.SaveToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CsvToolStripMenuItem, Me.TxtToolStripMenuItem})
         Me.SaveToolStripMenuItem.Name = "SaveToolStripMenuItem"
         Me.SaveToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.SaveToolStripMenuItem.Text = "New"
-        '
-        'QuitToolStripMenuItem
-        '
-        Me.QuitToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CsvToolStripMenuItem, Me.TxtToolStripMenuItem})
-        Me.QuitToolStripMenuItem.Name = "QuitToolStripMenuItem"
-        Me.QuitToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.QuitToolStripMenuItem.Text = "Save"
+        Me.SaveToolStripMenuItem.Text = "Save"
         '
         'CsvToolStripMenuItem
         '
@@ -1150,11 +1150,11 @@ Partial Class CARGO
         Me.TxtToolStripMenuItem.Size = New System.Drawing.Size(94, 22)
         Me.TxtToolStripMenuItem.Text = ".txt"
         '
-        'QuitToolStripMenuItem1
+        'QuitToolStripMenuItem
         '
-        Me.QuitToolStripMenuItem1.Name = "QuitToolStripMenuItem1"
-        Me.QuitToolStripMenuItem1.Size = New System.Drawing.Size(152, 22)
-        Me.QuitToolStripMenuItem1.Text = "Quit"
+        Me.QuitToolStripMenuItem.Name = "QuitToolStripMenuItem"
+        Me.QuitToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.QuitToolStripMenuItem.Text = "Quit"
         '
         'OptionsToolStripMenuItem
         '
@@ -1194,12 +1194,12 @@ Partial Class CARGO
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(40, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
         '
-        'ViewsToolStripMenuItem
+        'DataToolStripMenuItem
         '
-        Me.ViewsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TabulatedStabilityToolStripMenuItem, Me.MeshPropertiesToolStripMenuItem, Me.ShipsParticularsToolStripMenuItem})
-        Me.ViewsToolStripMenuItem.Name = "ViewsToolStripMenuItem"
-        Me.ViewsToolStripMenuItem.Size = New System.Drawing.Size(42, 20)
-        Me.ViewsToolStripMenuItem.Text = "Data"
+        Me.DataToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TabulatedStabilityToolStripMenuItem, Me.MeshPropertiesToolStripMenuItem, Me.ShipsParticularsToolStripMenuItem})
+        Me.DataToolStripMenuItem.Name = "DataToolStripMenuItem"
+        Me.DataToolStripMenuItem.Size = New System.Drawing.Size(42, 20)
+        Me.DataToolStripMenuItem.Text = "Data"
         '
         'TabulatedStabilityToolStripMenuItem
         '
@@ -1303,7 +1303,7 @@ Partial Class CARGO
         Me.Panel6.Controls.Add(Me.Label28)
         Me.Panel6.Controls.Add(Me.Mlengthtxt)
         Me.Panel6.Controls.Add(Me.Label27)
-        Me.Panel6.Controls.Add(Me.Button2)
+        Me.Panel6.Controls.Add(Me.Hidebtn)
         Me.Panel6.Controls.Add(Me.Label26)
         Me.Panel6.Controls.Add(Me.Label25)
         Me.Panel6.Controls.Add(Me.Label24)
@@ -1550,14 +1550,14 @@ Partial Class CARGO
         Me.Label27.TabIndex = 42
         Me.Label27.Text = "Mesh Length:"
         '
-        'Button2
+        'Hidebtn
         '
-        Me.Button2.Location = New System.Drawing.Point(69, 459)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(49, 23)
-        Me.Button2.TabIndex = 40
-        Me.Button2.Text = "Hide"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.Hidebtn.Location = New System.Drawing.Point(69, 459)
+        Me.Hidebtn.Name = "Hidebtn"
+        Me.Hidebtn.Size = New System.Drawing.Size(49, 23)
+        Me.Hidebtn.TabIndex = 40
+        Me.Hidebtn.Text = "Hide"
+        Me.Hidebtn.UseVisualStyleBackColor = True
         '
         'Label26
         '
@@ -1752,27 +1752,27 @@ Partial Class CARGO
         Me.Errortxt.Size = New System.Drawing.Size(199, 20)
         Me.Errortxt.TabIndex = 23
         '
-        'Button1
+        'Meshbtn
         '
-        Me.Button1.BackColor = System.Drawing.Color.YellowGreen
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(1069, 858)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(112, 23)
-        Me.Button1.TabIndex = 24
-        Me.Button1.Text = "Mesh properties"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.Meshbtn.BackColor = System.Drawing.Color.YellowGreen
+        Me.Meshbtn.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Meshbtn.Location = New System.Drawing.Point(1069, 858)
+        Me.Meshbtn.Name = "Meshbtn"
+        Me.Meshbtn.Size = New System.Drawing.Size(112, 23)
+        Me.Meshbtn.TabIndex = 24
+        Me.Meshbtn.Text = "Mesh properties"
+        Me.Meshbtn.UseVisualStyleBackColor = False
         '
-        'Button3
+        'Particularsbtn
         '
-        Me.Button3.BackColor = System.Drawing.Color.YellowGreen
-        Me.Button3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button3.Location = New System.Drawing.Point(941, 858)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(112, 23)
-        Me.Button3.TabIndex = 25
-        Me.Button3.Text = "Ships Particulars"
-        Me.Button3.UseVisualStyleBackColor = False
+        Me.Particularsbtn.BackColor = System.Drawing.Color.YellowGreen
+        Me.Particularsbtn.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Particularsbtn.Location = New System.Drawing.Point(941, 858)
+        Me.Particularsbtn.Name = "Particularsbtn"
+        Me.Particularsbtn.Size = New System.Drawing.Size(112, 23)
+        Me.Particularsbtn.TabIndex = 25
+        Me.Particularsbtn.Text = "Ships Particulars"
+        Me.Particularsbtn.UseVisualStyleBackColor = False
         '
         'Itertxt
         '
@@ -1813,8 +1813,8 @@ Partial Class CARGO
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1192, 884)
         Me.Controls.Add(Me.Itertxt)
-        Me.Controls.Add(Me.Button3)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Particularsbtn)
+        Me.Controls.Add(Me.Meshbtn)
         Me.Controls.Add(Me.Errortxt)
         Me.Controls.Add(Me.PATHxtxt)
         Me.Controls.Add(Me.DespWtxt)

@@ -42,7 +42,7 @@ Partial Public Class CARGO
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents Mdisplazmintxt As System.Windows.Forms.TextBox
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Particularsbtn As System.Windows.Forms.Button
     Friend WithEvents Column0 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn

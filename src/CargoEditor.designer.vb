@@ -1,19 +1,19 @@
 Partial Class CARGO
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Stresstxt As System.Windows.Forms.Button
+    Friend WithEvents Stressbtn As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CargoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents QuitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LoadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TabulatedStabilityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Septxt As System.Windows.Forms.TextBox
     Friend WithEvents PesoProptxt As System.Windows.Forms.TextBox
@@ -39,7 +39,7 @@ Partial Class CARGO
     Friend WithEvents CsvToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TxtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Errortxt As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Meshbtn As System.Windows.Forms.Button
     Friend WithEvents NumLayertxt As System.Windows.Forms.TextBox
     Friend WithEvents Numceldatxt As System.Windows.Forms.TextBox
     Friend WithEvents Xmintxt As System.Windows.Forms.TextBox
@@ -55,7 +55,7 @@ Partial Class CARGO
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Hidebtn As System.Windows.Forms.Button
     Friend WithEvents Mheighttxt As System.Windows.Forms.TextBox
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Mbeamtxt As System.Windows.Forms.TextBox

@@ -739,9 +739,9 @@ Public Class Form1
         Next
         If CARGO.tablaslbl.Text = "1" Then
             TABLES.Gzmaxlbl.Text = Format(maximo, "0.00")
-            TABLES.Label4.Text = ordenada.ToString
-            TABLES.Label7.Text = Format(sumDYN, "0.00")
-            TABLES.Label5.Text = dy.ToString
+            TABLES.Gzanglelbl.Text = ordenada.ToString
+            TABLES.Dynmaxlbl.Text = Format(sumDYN, "0.00")
+            TABLES.Dynanglelbl.Text = dy.ToString
         End If
 
     End Sub

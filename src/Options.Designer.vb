@@ -38,9 +38,9 @@ Partial Class Options
         Me.Newtonsrb = New System.Windows.Forms.RadioButton()
         Me.Tonnesrb = New System.Windows.Forms.RadioButton()
         Me.Unitlbl = New System.Windows.Forms.Label()
-        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.Relchk = New System.Windows.Forms.CheckBox()
         Me.Reltxt = New System.Windows.Forms.TextBox()
-        Me.CheckBox3 = New System.Windows.Forms.CheckBox()
+        Me.Abschk = New System.Windows.Forms.CheckBox()
         Me.Abstxt = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Itlimittxt = New System.Windows.Forms.TextBox()
@@ -168,12 +168,12 @@ Partial Class Options
         Me.Unitlbl.Text = "Tonnes"
         Me.Unitlbl.Name = "Unitlbl"
         '
-        'CheckBox2
+        'Relchk
         '
-        Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(12, 274)
-        Me.CheckBox2.Text = "Relative tolerance (%)"
-        Me.CheckBox2.Name = "CheckBox2"
+        Me.Relchk.AutoSize = True
+        Me.Relchk.Location = New System.Drawing.Point(12, 274)
+        Me.Relchk.Text = "Relative tolerance (%)"
+        Me.Relchk.Name = "Relchk"
         '
         'Reltxt
         '
@@ -181,12 +181,12 @@ Partial Class Options
         Me.Reltxt.Size = New System.Drawing.Size(60, 20)
         Me.Reltxt.Name = "Reltxt"
         '
-        'CheckBox3
+        'Abschk
         '
-        Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(12, 300)
-        Me.CheckBox3.Text = "Absolute tolerance"
-        Me.CheckBox3.Name = "CheckBox3"
+        Me.Abschk.AutoSize = True
+        Me.Abschk.Location = New System.Drawing.Point(12, 300)
+        Me.Abschk.Text = "Absolute tolerance"
+        Me.Abschk.Name = "Abschk"
         '
         'Abstxt
         '
@@ -215,9 +215,9 @@ Partial Class Options
         Me.Controls.Add(Me.Itlimittxt)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Abstxt)
-        Me.Controls.Add(Me.CheckBox3)
+        Me.Controls.Add(Me.Abschk)
         Me.Controls.Add(Me.Reltxt)
-        Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.Relchk)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.bendlbl)
@@ -254,9 +254,9 @@ Partial Class Options
     Friend WithEvents Newtonsrb As System.Windows.Forms.RadioButton
     Friend WithEvents Tonnesrb As System.Windows.Forms.RadioButton
     Friend WithEvents Unitlbl As System.Windows.Forms.Label
-    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Relchk As System.Windows.Forms.CheckBox
     Friend WithEvents Reltxt As System.Windows.Forms.TextBox
-    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Abschk As System.Windows.Forms.CheckBox
     Friend WithEvents Abstxt As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Itlimittxt As System.Windows.Forms.TextBox

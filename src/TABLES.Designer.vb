@@ -34,11 +34,11 @@ Partial Class TABLES
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Gzmaxlbl = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Gzanglelbl = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Dynmaxlbl = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Dynanglelbl = New System.Windows.Forms.Label()
         CType(Me.Dtgv1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dtgv2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -119,12 +119,12 @@ Partial Class TABLES
         Me.Label2.Text = "at heel angle"
         Me.Label2.Name = "Label2"
         '
-        'Label4
+        'Gzanglelbl
         '
-        Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(160, 448)
-        Me.Label4.Text = "0"
-        Me.Label4.Name = "Label4"
+        Me.Gzanglelbl.AutoSize = True
+        Me.Gzanglelbl.Location = New System.Drawing.Point(160, 448)
+        Me.Gzanglelbl.Text = "0"
+        Me.Gzanglelbl.Name = "Gzanglelbl"
         '
         'Label3
         '
@@ -133,12 +133,12 @@ Partial Class TABLES
         Me.Label3.Text = "Max dynamic stability"
         Me.Label3.Name = "Label3"
         '
-        'Label7
+        'Dynmaxlbl
         '
-        Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(490, 425)
-        Me.Label7.Text = "0"
-        Me.Label7.Name = "Label7"
+        Me.Dynmaxlbl.AutoSize = True
+        Me.Dynmaxlbl.Location = New System.Drawing.Point(490, 425)
+        Me.Dynmaxlbl.Text = "0"
+        Me.Dynmaxlbl.Name = "Dynmaxlbl"
         '
         'Label6
         '
@@ -147,23 +147,23 @@ Partial Class TABLES
         Me.Label6.Text = "at heel angle"
         Me.Label6.Name = "Label6"
         '
-        'Label5
+        'Dynanglelbl
         '
-        Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(490, 448)
-        Me.Label5.Text = "0"
-        Me.Label5.Name = "Label5"
+        Me.Dynanglelbl.AutoSize = True
+        Me.Dynanglelbl.Location = New System.Drawing.Point(490, 448)
+        Me.Dynanglelbl.Text = "0"
+        Me.Dynanglelbl.Name = "Dynanglelbl"
         '
         'TABLES
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(756, 476)
-        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Dynanglelbl)
         Me.Controls.Add(Me.Label6)
-        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Dynmaxlbl)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Gzanglelbl)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Gzmaxlbl)
         Me.Controls.Add(Me.Label1)
@@ -189,10 +189,10 @@ Partial Class TABLES
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Gzmaxlbl As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Gzanglelbl As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Dynmaxlbl As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Dynanglelbl As System.Windows.Forms.Label
 
 End Class

@@ -19,14 +19,14 @@ Public Class JobTests
                           If method = "iteration" Then Options.Iterationrb.Checked = True
                           Options.Bendchk.Checked = twist
                           Options.Dynchk.Checked = dynamics
-                          Options.CheckBox2.Checked = True
+                          Options.Relchk.Checked = True
                           Options.Reltxt.Text = "5"
                           CARGO.Wlengthtxt.Text = length
                           CARGO.Wheighttxt.Text = height
                           CARGO.Fasetxt.Text = "0"
                           CARGO.Beartxt.Text = "30"
                           CARGO.Vbtxt.Text = "12"
-                          CARGO.Stresstxt.PerformClick()
+                          CARGO.Stressbtn.PerformClick()
                       End Sub)
     End Function
 
@@ -168,7 +168,7 @@ Public Class JobTests
                    Assert.Equal(30.0, TABLES.Dtgv1(0, 3).Value)
                    Assert.Equal(6.3089, TABLES.Dtgv1(1, 3).Value, 3)
                    Assert.Equal(11, TABLES.dtgv2.RowCount)
-                   Assert.Equal({"9.81", "40", "2.94", "40"}, {TABLES.Gzmaxlbl.Text, TABLES.Label4.Text, TABLES.Label7.Text, TABLES.Label5.Text})
+                   Assert.Equal({"9.81", "40", "2.94", "40"}, {TABLES.Gzmaxlbl.Text, TABLES.Gzanglelbl.Text, TABLES.Dynmaxlbl.Text, TABLES.Dynanglelbl.Text})
                End Sub)
     End Sub
 
@@ -177,10 +177,10 @@ Public Class JobTests
         Ui.LoadShip()
         For Each fromMenu In {True, False}
             Ui.Run(Sub()
-                       If fromMenu Then CARGO.MeshPropertiesToolStripMenuItem.PerformClick() Else CARGO.Button1.PerformClick()
+                       If fromMenu Then CARGO.MeshPropertiesToolStripMenuItem.PerformClick() Else CARGO.Meshbtn.PerformClick()
                        Assert.True(CARGO.Panel6.Visible)
                        Assert.Equal({"100", "20", "10"}, {CARGO.Mlengthtxt.Text, CARGO.Mbeamtxt.Text, CARGO.Mheighttxt.Text})
-                       CARGO.Button2.PerformClick()
+                       CARGO.Hidebtn.PerformClick()
                        Assert.False(CARGO.Panel6.Visible)
                    End Sub)
         Next
@@ -194,7 +194,7 @@ Public Class JobTests
         Process.Start("ln", "-s /usr/bin/touch " & IO.Path.Combine(bin, "notepad.exe")).WaitForExit()
         Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim folder = Ui.LoadShip()
-        Ui.Run(Sub() CARGO.Button3.PerformClick())
+        Ui.Run(Sub() CARGO.Particularsbtn.PerformClick())
         Dim handed = folder & "Design.txt"
         For wait = 1 To 50
             If IO.File.Exists(handed) Then Exit For

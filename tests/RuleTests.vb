@@ -18,21 +18,21 @@ Public Class RuleTests
         JobTests.Computed()
         Dim balance = Function(absolute As Boolean) Ui.Run(Sub()
                                                                If method = "iteration" Then Options.Iterationrb.Checked = True
-                                                               Options.CheckBox2.Checked = False
-                                                               Options.CheckBox3.Checked = absolute
+                                                               Options.Relchk.Checked = False
+                                                               Options.Abschk.Checked = absolute
                                                                Options.Abstxt.Text = "50"
                                                                CARGO.Wlengthtxt.Text = "100"
                                                                CARGO.Wheighttxt.Text = "4"
-                                                               CARGO.Stresstxt.PerformClick()
+                                                               CARGO.Stressbtn.PerformClick()
                                                            End Sub)
         Assert.Empty(balance(True))
         Ui.Run(Sub()
-                   Assert.False(Options.CheckBox2.Checked)
+                   Assert.False(Options.Relchk.Checked)
                    Assert.InRange(Math.Abs(Val(CARGO.Errortxt.Text.Replace("Computation error", ""))), 0, 50)
                End Sub)
         Assert.Equal({"No ERROR configuration" & vbCrLf & " Set to relative 5%"}, balance(False))
         Ui.Run(Sub()
-                   Assert.True(Options.CheckBox2.Checked)
+                   Assert.True(Options.Relchk.Checked)
                    Assert.Equal("5", Options.Reltxt.Text)
                    Assert.InRange(Math.Abs(Val(CARGO.Errortxt.Text.Replace("Computation error", ""))), 0, 250)
                End Sub)
@@ -148,7 +148,7 @@ Public Class RuleTests
     <Fact>
     Public Sub EachStepAsksForTheOneBefore()
         Assert.Equal({"Load Data files"}, Ui.Run(Sub() CARGO.Computebtn.PerformClick()))
-        Assert.Equal({"Load Ship first"}, Ui.Run(Sub() CARGO.Stresstxt.PerformClick()))
+        Assert.Equal({"Load Ship first"}, Ui.Run(Sub() CARGO.Stressbtn.PerformClick()))
         JobTests.Computed()
         Dim nothingToSave = "No calculation done" & vbCrLf & "NOTHING TO SAVE"
         Assert.Equal({nothingToSave, nothingToSave}, Ui.Run(Sub() CARGO.CsvToolStripMenuItem.PerformClick()))
@@ -160,7 +160,7 @@ Public Class RuleTests
         IO.File.Delete(IO.Path.Combine(folder, "Hydrost.csv"))
         Assert.Equal({"Hydrost file not found"}, Ui.Run(Sub()
                                                             Form1.fbd.SelectedPath = folder
-                                                            CARGO.SaveToolStripMenuItem.PerformClick()
+                                                            CARGO.NewToolStripMenuItem.PerformClick()
                                                         End Sub))
         For Each empty In {"", vbLf}
             IO.File.WriteAllText(IO.Path.Combine(folder, "Cargo.csv"), empty)

@@ -97,7 +97,7 @@ Friend Module Ui
         Dim folder = ShipFolder()
         Run(Sub()
                 Form1.fbd.SelectedPath = folder
-                CARGO.SaveToolStripMenuItem.PerformClick()
+                CARGO.NewToolStripMenuItem.PerformClick()
             End Sub)
         Return folder
     End Function
