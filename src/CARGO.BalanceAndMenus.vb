@@ -137,7 +137,7 @@ Partial Public Class CARGO
         Dim i As Integer
         Dim n As Integer
         Dim bl As Double
-        Dim Lbs As Double
+        Dim Multip As Double
         n = vols.Length - 1
         ' Every series on the three charts is cleared so the bending and torsion views never
         ' overlay.
@@ -159,14 +159,14 @@ Partial Public Class CARGO
         ' Loads are multiplied by 9.81 only when the unit label reads "Newtons", e.g. 10 becomes
         ' 98.1. Shear and moment below are not scaled.
         If Options.Unitlbl.Text = "Newtons" Then
-            Lbs = 9.81
-        Else : Lbs = 1
+            Multip = 9.81
+        Else : Multip = 1
         End If
 
         For i = 0 To n
             bl = BlockCG(i)
-            Chart3.Series("FZnet").Points.AddXY(bl, FuerzNet(i) * Lbs)
-            Chart3.Series("PPr").Points.AddXY(bl, (-PesoTOT(i) * Lbs))
+            Chart3.Series("FZnet").Points.AddXY(bl, FuerzNet(i) * Multip)
+            Chart3.Series("PPr").Points.AddXY(bl, (-PesoTOT(i) * Multip))
 
         Next i
 
@@ -451,7 +451,7 @@ Partial Public Class CARGO
 
     Sub wave_motion()
         Dim ec, Wlength, Fase, Lrel, C, P, x As Double
-        Dim m, WL, wh, Xc, y, za As Double
+        Dim m, Celeridad, wh, Xc, y, za As Double
         Dim n As Integer
 
 
@@ -464,7 +464,7 @@ Partial Public Class CARGO
 
         ' Deep-water wave speed in knots from the wavelength. 3.03*sqrt(L/1.56) is about
         ' 2.43*sqrt(L), so a wavelength of 100 gives about 24.3 knots.
-        WL = 3.03 * Math.Sqrt((Wlength / 1.56))
+        Celeridad = 3.03 * Math.Sqrt((Wlength / 1.56))
 
 
 
@@ -481,7 +481,7 @@ Partial Public Class CARGO
         ' Only the component of the wave speed along the bearing (in degrees) counts, and it adds
         ' to the ship speed. The factor 1852/3600 turns knots into metres per second: 34.3 knots
         ' gives about 17.6.
-        Vel_wave = WL * Math.Cos(Math.PI * Beart / 180)
+        Vel_wave = Celeridad * Math.Cos(Math.PI * Beart / 180)
         VWx = (Vel + Vel_wave) * 1852 / 3600
 
         Dim ze, zant As Double
@@ -492,7 +492,7 @@ Partial Public Class CARGO
         Dim DY As Double = 0
         Dim delta As Double = 0
         m = 0
-        Dim zmax, incd1, incz2, incc1, incc2, zinc1, zinc2, inca, incb, xquad As Double
+        Dim mmax, incd1, incz2, incc1, incc2, zinc1, zinc2, inca, incb, xquad As Double
 
 
         For xquad = 0 To cuads(n) Step cuads(n) / 100
@@ -515,8 +515,8 @@ Partial Public Class CARGO
             m = (za - zant) / (delta - DY)
             ' Compared with the largest slope so far, so the kept point is the one with the
             ' largest slope.
-            If Math.Abs(m) > Math.Abs(zmax) Then
-                zmax = m
+            If Math.Abs(m) > Math.Abs(mmax) Then
+                mmax = m
                 incd1 = xc
                 incz2 = ze
             End If
@@ -780,19 +780,19 @@ Partial Public Class CARGO
     End Sub
 
     ''' <summary>
-    ''' Writes dtgv1 to Cargo plus the extension in extensionlbl, overwriting any existing file. The
-    ''' separator from Options is held in faseW.
+    ''' Writes dtgv1 to Cargo plus the extension in extensionlbl, overwriting any existing file, with
+    ''' the separator from Options.
     ''' </summary>
     Sub guardar_carga()
-        Dim fechax, fechay, fechaz, inchy, incz, incpz, preLCG As String
+        Dim Itemst, Weightst, Lcgst, TtGst, Lcg2st, KGst, Lcg1st As String
         Dim valor0, valor1 As Double
         Dim n, i As Integer
-        Dim linea, faseW As String
+        Dim linea, Separador As String
         n = dtgv1.RowCount
 
         Dim llave As String
         llave = PATHxtxt.Text
-        faseW = Options.Septxt.Text
+        Separador = Options.Septxt.Text
         Dim fichero As String = llave & "\Cargo" & extensionlbl.Text
         Dim sw As New System.IO.StreamWriter(fichero)
 
@@ -805,14 +805,14 @@ Partial Public Class CARGO
             If valor0 <> valor1 Then
 
 
-                fechax = Convert.ToString(dtgv1(0, i).Value)
-                fechay = Convert.ToString(dtgv1(1, i).Value)
-                fechaz = Convert.ToString(dtgv1(2, i).Value)
-                preLCG = valor0.ToString
-                incz = valor1.ToString
-                inchy = Convert.ToString(dtgv1(5, i).Value)
-                incpz = Convert.ToString(dtgv1(6, i).Value)
-                linea = fechax & faseW & fechay & faseW & fechaz & faseW & preLCG & faseW & incz & faseW & inchy & faseW & incpz
+                Itemst = Convert.ToString(dtgv1(0, i).Value)
+                Weightst = Convert.ToString(dtgv1(1, i).Value)
+                Lcgst = Convert.ToString(dtgv1(2, i).Value)
+                Lcg1st = valor0.ToString
+                Lcg2st = valor1.ToString
+                TtGst = Convert.ToString(dtgv1(5, i).Value)
+                KGst = Convert.ToString(dtgv1(6, i).Value)
+                linea = Itemst & Separador & Weightst & Separador & Lcgst & Separador & Lcg1st & Separador & Lcg2st & Separador & TtGst & Separador & KGst
 
                 sw.WriteLine(linea)
             End If

@@ -212,17 +212,17 @@ Partial Public Class CARGO
     End Sub
 
     Private Sub DelLoadbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelLoadbtn.Click
-        Dim [rem] As Integer
-        [rem] = dtgv1.CurrentCell.RowIndex
+        Dim fila As Integer
+        fila = dtgv1.CurrentCell.RowIndex
         ' The DataGridView new-row placeholder cannot be removed, hence the check.
-        If Not dtgv1.Rows([rem]).IsNewRow Then dtgv1.Rows.RemoveAt([rem])
+        If Not dtgv1.Rows(fila).IsNewRow Then dtgv1.Rows.RemoveAt(fila)
 
 
     End Sub
 
     Public Sub calcula_grid()
         Dim ppg0, Weight As Double
-        Dim MomTot, PpgTot, TotPeso, MomNeto, PesoCG As Double
+        Dim KGcarga, PpgTot, TotPeso, MomNeto, PesoCG As Double
         Dim x As Integer
         Dim rows As Integer
         Dim ppg1, ppg2 As Double
@@ -237,7 +237,7 @@ Partial Public Class CARGO
         PpgTot = 0
         PesoCG = 0
         TotPeso = 0
-        MomTot = 0
+        KGcarga = 0
 
         For x = 0 To rows - 1
             Weight = Val(dtgv1.Item(1, x).Value)                         'Weight at x
@@ -249,12 +249,12 @@ Partial Public Class CARGO
             ' PesosT.
             If ppg1 <> ppg2 Then reparte_carga(ppg1, ppg0, ppg2, Weight) 'distribuye la masa puntual repartía si tiene longitud
             CGcarga = Val(dtgv1.Item(5, x).Value)                        'CG de la carga
-            MomTot = Val(dtgv1.Item(6, x).Value)                         'Moment of load from midship
+            KGcarga = Val(dtgv1.Item(6, x).Value)                         'KG of the load
 
             TotPeso = TotPeso + Weight
             PpgTot = PpgTot + (ppg0 * Weight)
             PesoCG = PesoCG + (CGcarga * Weight)
-            MomNeto = MomNeto + (MomTot * Weight)
+            MomNeto = MomNeto + (KGcarga * Weight)
         Next
         desplaz = TotPeso
         disptxt.Text = desplaz.ToString()
@@ -389,34 +389,30 @@ Partial Public Class CARGO
 
     Public Sub calados()
 
-        Dim despla, kmtrim, km2, Ctr, Crp, CpP, Cpr, LB, LF As Double
+        Dim LWL, KMtrim, Trimcm, km2, Ctr, TrimPr, TrimPp, Cpr, Cpp, LCF, LCB As Double
 
         KMtrim = Val(dtgv2.Item(17, 0).Value)        'La proporciona el programa libre
-        Despla = Val(dtgv2.Item(2, 0).Value)             'obtiene el desplazamiento para un calado
-        LF = Val(dtgv2.Item(6, 0).Value)
-        LB = Val(dtgv2.Item(13, 0).Value)                'LB from midship in meters
+        LWL = Val(dtgv2.Item(2, 0).Value)             'eslora en la flotación
+        LCB = Val(dtgv2.Item(6, 0).Value)
+        LCF = Val(dtgv2.Item(13, 0).Value)                'LCF from midship in meters
         Ctr = Val(dtgv2.Item(0, 0).Value)                'trim draft
 
-        Mtu = desplaz * (KMtrim - KG) / (Despla * 100)    ' depende del trim en % (/100)
-        ' Kmtrim is the same variable as KMtrim, so its table value must be used in Mtu above
-        ' before it is reused here for the trim.
-        Kmtrim = desplaz * (LF - PpG) / Mtu
-        km2 = (Despla / 2 - LB)
-        ' The trim is split between the ends in proportion to Despla/2 + km2 and Despla/2 -
-        ' km2, which add up to Despla, so Crp + CpP = Kmtrim / 100. Example: Despla 100, LB 40
-        ' and Kmtrim 50 give km2 10, Crp 0.3 and CpP 0.2.
-        Crp = (Kmtrim * (Despla / 2 + km2)) / (Despla * 100)   'Kmtrim in in mill
-        CpP = (Kmtrim * (Despla / 2 - km2)) / (Despla * 100)
-        Cpr = Ctr - Crp
-        ' VB names ignore case, so CPP, CpP and Cpp are one variable; this line replaces the
-        ' forward trim share with the draft shown in Cpptxt.
-        CPP = Ctr + CpP
+        Mtu = desplaz * (KMtrim - KG) / (LWL * 100)    ' depende del trim en % (/100)
+        Trimcm = desplaz * (LCB - PpG) / Mtu
+        km2 = (LWL / 2 - LCF)
+        ' The trim is split between the ends in proportion to LWL/2 + km2 and LWL/2 -
+        ' km2, which add up to LWL, so TrimPr + TrimPp = Trimcm / 100. Example: LWL 100, LCF 40
+        ' and Trimcm 50 give km2 10, TrimPr 0.3 and TrimPp 0.2.
+        TrimPr = (Trimcm * (LWL / 2 + km2)) / (LWL * 100)   'Trimcm in cm
+        TrimPp = (Trimcm * (LWL / 2 - km2)) / (LWL * 100)
+        Cpr = Ctr - TrimPr
+        Cpp = Ctr + TrimPp
 
         Cmtxt.Text = Ctr.ToString()
         Cprtxt.Text = Cpr.ToString()
         Cpptxt.Text = Cpp.ToString()
 
-        TrimPPtxt.Text = Format(Kmtrim / 100, "00.00")
+        TrimPPtxt.Text = Format(Trimcm / 100, "00.00")
 
     End Sub
 
@@ -460,10 +456,10 @@ Partial Public Class CARGO
 
 
     Public Sub ecuacion_Ola(ByVal faseW As Double, ByVal L As Double, ByVal h As Double, ByVal incz As Double, ByVal incalfa As Double, ByVal flag0 As Integer)
-        Dim argS, AmplW, SinxL, Heeldeg As Double
+        Dim argS, Lrel, AmplW, Heelrad As Double
         Dim nseccion As Integer
         Dim SinOla2 As Double
-        Dim pierdolinea0 As Double
+        Dim SinOla As Double
         Dim x, pi As Double
         Dim x2 As Double
         Dim r As Double
@@ -479,7 +475,7 @@ Partial Public Class CARGO
         pi = Math.PI
 
 
-        Heeldeg = incalfa * pi / 180
+        Heelrad = incalfa * pi / 180
 
         ' In still water the wave length becomes the last station position and the height 0,
         ' so with no heel every Ola entry equals incz.
@@ -489,10 +485,10 @@ Partial Public Class CARGO
             h = 0           'en aguas tranquilas
         End If
 
-        AmplW = cuads(nseccion) / L
-        argS = pi * AmplW
+        Lrel = cuads(nseccion) / L
+        argS = pi * Lrel
         ' Half the height is the amplitude, so crest to trough equals h.
-        SinxL = h / 2                                'Amplitud Ola función seno
+        AmplW = h / 2                                'Amplitud Ola función seno
         Chart2.ChartAreas(0).AxisX.Minimum = cuads(0) - cuads(nseccion) / 2
         Chart2.ChartAreas(0).AxisX.Maximum = cuads(nseccion) / 2
 
@@ -502,15 +498,15 @@ Partial Public Class CARGO
             ' length) * 2π / L. Example: L 100 and a station 25 m forward of midship give x =
             ' π/2.
             x = PLio * 2 * argS / cuads(cuads.Length - 1)
-            pierdolinea0 = SinxL * Math.Cos(x + faseW)
+            SinOla = AmplW * Math.Cos(x + faseW)
 
-            r = x * Math.Sin(Heeldeg) + pierdolinea0 * Math.Cos(Heeldeg) + incz
+            r = x * Math.Sin(Heelrad) + SinOla * Math.Cos(Heelrad) + incz
             Ola(nseccion) = r
 
             If torsioncont = 2 Then
                 'calcula las olas para la parte del casco en el otro lado
-                SinOla2 = SinxL * Math.Cos(x + faseW - pi)
-                x2 = x * Math.Sin(Heeldeg) + SinOla2 * Math.Cos(Heeldeg) + incz
+                SinOla2 = AmplW * Math.Cos(x + faseW - pi)
+                x2 = x * Math.Sin(Heelrad) + SinOla2 * Math.Cos(Heelrad) + incz
                 Ola2(nseccion) = x2
             End If
 
@@ -583,7 +579,7 @@ Partial Public Class CARGO
         Dim Differ, Summa As Double
         Dim dif, Mom, ValueTot, densw As Double
         Dim AreaM, AreaM1 As Double
-        Dim Value, Area0 As Double
+        Dim Value, MomTotal As Double
 
         ' Pass 0 starts with a factor of 1 so the raw still-water volume can be measured.
         If flag0 = 0 Then FcorreccionDesp = 1
@@ -615,7 +611,7 @@ Partial Public Class CARGO
             vols(E + 1) = ValueTot
         Next
         Value = dif + 0.5 * densw * (areas(0) + areas(a))           'Acumula la primera y ultima cuaderna
-        Area0 = Mom1 + BlockCG(0) * vols(0) + BlockCG(a + 1) * vols(a + 1)     'Acumula los segmentos extremos
+        MomTotal = Mom1 + BlockCG(0) * vols(0) + BlockCG(a + 1) * vols(a + 1)     'Acumula los segmentos extremos
         If flag0 = 0 Then
             ' Example: raw buoyancy 9800 against desplaz 10000 sets the factor to about
             ' 1.0204, and later wave passes are scaled the same way.
@@ -630,7 +626,7 @@ Partial Public Class CARGO
         Despw = Summa
         ' LCB is the moment of the interval buoyancies about BlockCG divided by the total
         ' buoyancy.
-        LBW = Area0 / Despw
+        LBW = MomTotal / Despw
         'We have the LCB, now we need the waterline
         'Y sale desplazamiento y LCB
         Bonytxt.Text = "LCB=" & Format(LBW, "00,0") 'Porque me sale en metros y le sumo el calado, la AP en m
@@ -740,12 +736,12 @@ Partial Public Class CARGO
 
     Public Sub Flectores()
         Dim bl As Integer
-        Dim xCG, area, del_y, del_p, Del_mom, del_moment, ShearMx, xK As Double
+        Dim xCG, area, del_y, del_p, Del_mom, del_moment, BendMx, xK As Double
 
         ReDim Flect(BlockCG.Length)
         Flect(0) = 0
 
-        ShearMx = 0
+        BendMx = 0
         ' Bending moment is the running trapezoid integral of shear.
         For bl = 1 To FuerzNet.Length - 1
             del_y = BlockCG(bl) - BlockCG(bl - 1)               'distnaciaas de peso entre flectores entre cuadernas
@@ -765,13 +761,13 @@ Partial Public Class CARGO
             del_moment = del_p * (xCG - BlockCG(0))
             Flect(bl) = Flect(bl) - del_moment
 
-            If Math.Abs(Flect(bl)) > Math.Abs(ShearMx) Then
-                ShearMx = Flect(bl)
+            If Math.Abs(Flect(bl)) > Math.Abs(BendMx) Then
+                BendMx = Flect(bl)
                 xK = xCG
             End If
         Next
 
-        Bendtxt.Text = (ShearMx * (-1)).ToString()
+        Bendtxt.Text = (BendMx * (-1)).ToString()
         BendAt.Text = xK.ToString()
     End Sub
 

@@ -14,12 +14,12 @@ Partial Public Class CARGO
 
         Dim LCGst As String
         Dim volst As String
-        Dim Cortt As String
-        Dim Flectt As String
-        Dim tt As String
-        Dim ttt As String
-        Dim ttt2 As String
-        Dim Butoc As String
+        Dim Netst As String
+        Dim Cortst As String
+        Dim Flectst As String
+        Dim Torsst As String
+        Dim TorsTst As String
+        Dim Pressst As String
         Dim linea As String
         Dim n As Integer
         Dim SepM, Rutain As String
@@ -37,14 +37,13 @@ Partial Public Class CARGO
         For i = 1 To n
             LCGst = BlockCG(i).ToString
             volst = vols(i).ToString
-            Cortt = FuerzNet(i).ToString
-            Flectt = Cort(i).ToString
-            tt = Flect(i).ToString
-            ttt = tors(i)
-            ttt2 = torsT(i)
-            Butoc = PressForce(i)
-            ' The values follow the header order, whatever the variable names say.
-            linea = LCGst & SepM & volst & SepM & Cortt & SepM & Flectt & SepM & tt & SepM & ttt & SepM & ttt2 & SepM & Butoc
+            Netst = FuerzNet(i).ToString
+            Cortst = Cort(i).ToString
+            Flectst = Flect(i).ToString
+            Torsst = tors(i)
+            TorsTst = torsT(i)
+            Pressst = PressForce(i)
+            linea = LCGst & SepM & volst & SepM & Netst & SepM & Cortst & SepM & Flectst & SepM & Torsst & SepM & TorsTst & SepM & Pressst
             filestr.WriteLine(linea)
         Next
         filestr.Close()
@@ -53,17 +52,17 @@ Partial Public Class CARGO
 
     Sub tabula_esfuerzos()
         Dim LCGst As String
-        Dim Cortt As String
-        Dim Flectt As String
-        Dim tt As String
+        Dim Netst As String
+        Dim Cortst As String
+        Dim Flectst As String
         Dim n As Integer
         n = UBound(BlockCG)
         For i = 1 To n
             LCGst = BlockCG(i).ToString
-            Cortt = FuerzNet(i).ToString
-            Flectt = Cort(i).ToString
-            tt = Flect(i).ToString
-            TABLES.dtgv2.Rows.Add(LCGst, Cortt, Flectt, tt)
+            Netst = FuerzNet(i).ToString
+            Cortst = Cort(i).ToString
+            Flectst = Flect(i).ToString
+            TABLES.dtgv2.Rows.Add(LCGst, Netst, Cortst, Flectst)
         Next
     End Sub
 

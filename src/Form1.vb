@@ -330,14 +330,13 @@ Public Class Form1
         x = 0
         layNom_actual = ""
         Dim c As Integer = 1
-        ' Despite the names, Ymin ends as the largest field 1, and Ymax and Zmin end as the
-        ' smallest and largest field 2; the display at the end relies on that. The seeds assume
-        ' coordinates within ±1000.
+        ' Ymax ends as the largest field 1 (y), and Zmin and Zmax as the smallest and largest
+        ' field 2 (z). The seeds assume coordinates within ±1000.
         Dim Xmin As Double = 1000
         Dim Xmax As Double = -1000
-        Dim Ymin As Double = -1000
-        Dim Ymax As Double = 1000
-        Dim Zmin As Double = -1000
+        Dim Ymax As Double = -1000
+        Dim Zmin As Double = 1000
+        Dim Zmax As Double = -1000
         oneline = sr.ReadLine
         myString = Split(oneline, sep)
         ' One row per layer as counted in the header, and cuads.Length + 1 blocks, matching blkCG.
@@ -386,10 +385,10 @@ Public Class Form1
             If Val(myString(5)) < Xmin Then Xmin = Val(myString(5))
             If Val(myString(4)) > Xmax Then Xmax = Val(myString(4))
 
-            If Val(myString(1)) > Ymin Then Ymin = Val(myString(1))
-            If Val(myString(2)) < Ymax Then Ymax = Val(myString(2))
+            If Val(myString(1)) > Ymax Then Ymax = Val(myString(1))
+            If Val(myString(2)) < Zmin Then Zmin = Val(myString(2))
 
-            If Val(myString(2)) > Zmin Then Zmin = Val(myString(2))
+            If Val(myString(2)) > Zmax Then Zmax = Val(myString(2))
 
             Dim ind_pos1, ind_pos2 As Integer
             Dim alpha As Double
@@ -487,10 +486,10 @@ Public Class Form1
 
             CARGO.Xmintxt.Text = Xmin.ToString
             CARGO.Xmaxtxt.Text = Xmax.ToString
-            CARGO.Ymintxt.Text = (-Ymin).ToString
-            CARGO.Ymaxtxt.Text = Ymin.ToString
-            CARGO.Zmintxt.Text = Ymax.ToString
-            CARGO.Zmaxtxt.Text = Zmin.ToString
+            CARGO.Ymintxt.Text = (-Ymax).ToString
+            CARGO.Ymaxtxt.Text = Ymax.ToString
+            CARGO.Zmintxt.Text = Zmin.ToString
+            CARGO.Zmaxtxt.Text = Zmax.ToString
 
         ' Must run before pesos_correction, which reads each layer's total from LAYRS(i, 4), that
         ' is field 3 of its T line.
@@ -589,23 +588,23 @@ Public Class Form1
         CARGO.Avltxt.Text = (maxDisp - desipresar).ToString
         Dim ld, ll As Double
         Dim sup, inf As Double
-        Dim prueba, trabajo As Integer
+        Dim filaInf, filaSup As Integer
         inf = minDisp
         sup = maxDisp
-        trabajo = hyY
-        ' Rows must be in ascending displacement: prueba ends as the last row below the target and
-        ' trabajo as the first row above it. A target equal to a table entry is bracketed by its
+        filaSup = hyY
+        ' Rows must be in ascending displacement: filaInf ends as the last row below the target and
+        ' filaSup as the first row above it. A target equal to a table entry is bracketed by its
         ' neighbours; at the minimum diff1 is 0 and row 0 is returned, at the maximum the last row.
         For r = 0 To hyY
             If hydrost(r, 5) < desipresar Then
                 inf = hydrost(r, 5)
-                prueba = r
+                filaInf = r
             End If
         Next
         For v = hyY To 0 Step -1
             If hydrost(v, 5) > desipresar Then
                 sup = hydrost(v, 5)
-                trabajo = v
+                filaSup = v
             End If
         Next
         ' With displacements 1000 and 1200 around 1050, diff1 = 50 and diff3 = 200, so a draft
@@ -614,9 +613,9 @@ Public Class Form1
 
         Dim cols As Integer = hyX
         For i = 0 To cols
-            ld = (hydrost(trabajo, i) - hydrost(prueba, i)) / diff3
+            ld = (hydrost(filaSup, i) - hydrost(filaInf, i)) / diff3
             ll = ld * diff1
-            hydrostC(i) = hydrost(prueba, i) + ll
+            hydrostC(i) = hydrost(filaInf, i) + ll
             CARGO.dtgv2(i, 0).Value = hydrostC(i)
         Next
     End Sub
@@ -632,26 +631,26 @@ Public Class Form1
     Public Sub stabilityKN(ByVal desplaz As Double)
         Dim ld, ll As Double
         Dim sup, inf As Double
-        Dim prueba, trabajo As Integer
+        Dim filaInf, filaSup As Integer
         Dim i As Integer
         For r = 0 To KNy
             If KN(r, 0) < desplaz Then
                 inf = KN(r, 0)
-                prueba = r
+                filaInf = r
             End If
         Next
         For v = KNy To 0 Step -1
             If KN(v, 0) >= desplaz Then
                 sup = KN(v, 0)
-                trabajo = v
+                filaSup = v
             End If
         Next
         interpolar(desplaz, inf, sup)
 
         For i = 0 To KNx
-            ld = (KN(trabajo, i) - KN(prueba, i)) / diff3
+            ld = (KN(filaSup, i) - KN(filaInf, i)) / diff3
             ll = ld * diff1
-            KNC(i) = KN(prueba, i) + ll
+            KNC(i) = KN(filaInf, i) + ll
 
         Next
 
