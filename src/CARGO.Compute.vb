@@ -576,7 +576,7 @@ Partial Public Class CARGO
 
     Public Sub Volumen_Carena(ByVal flag0 As Integer)
         Dim a, E As Integer
-        Dim Differ, Summa As Double
+        Dim Differ As Double
         Dim dif, Mom, ValueTot, densw As Double
         Dim AreaM, AreaM1 As Double
         Dim Value, MomTotal As Double
@@ -622,8 +622,7 @@ Partial Public Class CARGO
 
 
         'Displacements
-        Summa = Value
-        Despw = Summa
+        Despw = Value
         ' LCB is the moment of the interval buoyancies about BlockCG divided by the total
         ' buoyancy.
         LBW = MomTotal / Despw
@@ -835,7 +834,7 @@ Partial Public Class CARGO
         Next
 
         'denominado de la fórmula, es el CG del barco + la eslora /2 calculada con las cuadernas
-        fact = Int(BlockCG.Length - 1)
+        fact = BlockCG.Length - 1
 
         For bl = 1 To BlockCG.Length - 1
             'parte proporcional de la torsión por el momento de la carga debido a la posición xCG

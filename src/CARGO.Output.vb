@@ -27,7 +27,7 @@ Partial Public Class CARGO
         SepM = Options.Sep2txt.Text
         ' The file name is fixed, so each save overwrites the previous stress file, e.g. "C:\work"
         ' with ".csv" gives "C:\work\OUT_Stress.csv".
-        Dim outarchivo As String = Rutain & "\" & "OUT_Stress" & extensionlbl.Text
+        Dim outarchivo As String = Rutain & "\OUT_Stress" & extensionlbl.Text
         Dim filestr As New System.IO.StreamWriter(outarchivo)
         ' Every result array must reach index n, the upper bound of BlockCG.
         n = UBound(BlockCG)

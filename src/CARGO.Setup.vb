@@ -33,9 +33,9 @@ Partial Public Class CARGO
 
 
         For i = 0 To columnas
-            ' Int truncates, so every column is 68 pixels wide. If the grid has no columns, the
+            ' Every column is 68 pixels wide. If the grid has no columns, the
             ' loop above runs zero times.
-            dtgv2.Columns(i).Width = Int(68.94117647058823)
+            dtgv2.Columns(i).Width = 68
         Next
         ' Row 0 holds the interpolated hydrostatics that find_hydrost writes and the
         ' computations read back; a value set in the new-row placeholder would be lost.

@@ -86,11 +86,10 @@ Public Class Form1
         Dim myString2() As String
         Dim ext As Integer
 
-        Dim filewithpath As String = newfile
         Dim oneline As String
         Dim sr As System.IO.StreamReader
         Try
-            sr = System.IO.File.OpenText(filewithpath)
+            sr = System.IO.File.OpenText(newfile)
         Catch ex As Exception
             MsgBox("Bonjean file not found")
             Exit Sub
@@ -102,8 +101,8 @@ Public Class Form1
         myString = Split(oneline, sep)
         extEst = Val(myString(0))
         ext = Val(myString(1))
-        bonY = CInt(Val(extEst) - 1)
-        bonX = CInt(Val(ext))
+        bonY = extEst - 1
+        bonX = ext
         Dim jj As Integer = 0
         Dim kk As Integer = -1
 
@@ -179,11 +178,10 @@ Public Class Form1
         Dim myString2() As String
         Dim ext As Integer
 
-        Dim filewithpath As String = newfile
         Dim oneline As String
         Dim sr As System.IO.StreamReader
         Try
-            sr = System.IO.File.OpenText(filewithpath)
+            sr = System.IO.File.OpenText(newfile)
         Catch ex As Exception
             MsgBox("Hydrost file not found")
 
@@ -194,8 +192,8 @@ Public Class Form1
         myString = Split(oneline, sep)
         extEst = Val(myString(0))
         ext = Val(myString(1))
-        hyY = CInt(Val(extEst))
-        hyX = CInt(Val(ext))
+        hyY = extEst
+        hyX = ext
 
         Dim jj As Integer = 0
         Dim kk As Integer = 0
@@ -237,11 +235,10 @@ Public Class Form1
         Dim myString2() As String
         Dim ext As Integer
 
-        Dim filewithpath As String = newfile
         Dim oneline As String
         Dim sr As System.IO.StreamReader
         Try
-            sr = System.IO.File.OpenText(filewithpath)
+            sr = System.IO.File.OpenText(newfile)
         Catch ex As Exception
             MsgBox("Cross Curves file not found")
 
@@ -252,8 +249,8 @@ Public Class Form1
         myString = Split(oneline, sep)
         extEst = Val(myString(0))
         ext = Val(myString(1))
-        KNy = CInt(Val(extEst))
-        KNx = CInt(Val(ext))
+        KNy = extEst
+        KNx = ext
 
         Dim jj As Integer = 0
         Dim kk As Integer = 0
@@ -313,15 +310,13 @@ Public Class Form1
         Dim x As Integer
         Dim capa As Integer
         Dim layNom_actual As String
-        Dim filewithpath As String
-        filewithpath = newfile
         TextBox2.Text = newfile
         capa = -1
 
         Dim oneline As String
         Dim sr As System.IO.StreamReader
         Try
-            sr = System.IO.File.OpenText(filewithpath)
+            sr = System.IO.File.OpenText(newfile)
         Catch ex As Exception
             MsgBox("Longitudinal Weights distribution file not found" & vbCrLf & " INPUT LOADS FROM SHIPS GRID" & vbCrLf & "Keep on Working")
 
@@ -574,18 +569,17 @@ Public Class Form1
 
     End Sub
     Public Sub find_hydrost(ByVal desplazm As Double)
-        Dim desipresar, maxDisp, minDisp As Double
-        desipresar = desplazm
+        Dim maxDisp, minDisp As Double
         maxDisp = hydrost(hyY, 5)
         minDisp = hydrost(0, 5)
-        If desipresar > maxDisp Then
+        If desplazm > maxDisp Then
             MsgBox("OVERLOAD")
             Exit Sub
-        ElseIf desipresar < minDisp Then
+        ElseIf desplazm < minDisp Then
             MsgBox("NO SUCH DISPLACEMENT") : Exit Sub
         End If
         CARGO.Maxdisptxt.Text = maxDisp.ToString
-        CARGO.Avltxt.Text = (maxDisp - desipresar).ToString
+        CARGO.Avltxt.Text = (maxDisp - desplazm).ToString
         Dim ld, ll As Double
         Dim sup, inf As Double
         Dim filaInf, filaSup As Integer
@@ -596,20 +590,20 @@ Public Class Form1
         ' filaSup as the first row above it. A target equal to a table entry is bracketed by its
         ' neighbours; at the minimum diff1 is 0 and row 0 is returned, at the maximum the last row.
         For r = 0 To hyY
-            If hydrost(r, 5) < desipresar Then
+            If hydrost(r, 5) < desplazm Then
                 inf = hydrost(r, 5)
                 filaInf = r
             End If
         Next
         For v = hyY To 0 Step -1
-            If hydrost(v, 5) > desipresar Then
+            If hydrost(v, 5) > desplazm Then
                 sup = hydrost(v, 5)
                 filaSup = v
             End If
         Next
         ' With displacements 1000 and 1200 around 1050, diff1 = 50 and diff3 = 200, so a draft
         ' going from 4.0 to 4.4 gives 4.1.
-        interpolar(desipresar, inf, sup)
+        interpolar(desplazm, inf, sup)
 
         Dim cols As Integer = hyX
         For i = 0 To cols
